@@ -1,0 +1,190 @@
+Partial Public Class Form1
+    Inherits DevComponents.DotNetBar.Office2007Form
+
+    ''' <summary>
+    ''' Moves the current row's data up one row in the grid on the active tab. Only columns 1 to N
+    ''' are exchanged, so column 0 stays with its row position. N is 1, 2, 21, 6, 13, 13 and 6 in
+    ''' the order the tabs are tested, and each grid needs at least N+1 columns.
+    ''' </summary>
+    Private Sub SwapRowWithPrevious(ByVal sender As Object, ByVal e As EventArgs)
+        ' The grid is picked by exact, case-sensitive tab text. If a tab is renamed, no branch
+        ' matches and nothing happens.
+        Dim name As String = TabControl1.SelectedTab.Text
+        If name = "gespreidde componenten" Then
+            Try
+
+                ' Only slots 1 to N are used, matching the cell indexes. Slot 0 stays empty.
+                Dim arr(2) As String
+                Dim i As Integer
+                Dim j As Integer
+
+                For i = 1 To 1
+                    ' The current row is buffered before anything is written, so its values
+                    ' survive being overwritten. A missing column fails here, before any write, so
+                    ' the swap never completes halfway. Appending "" turns Nothing into an empty
+                    ' string, so the row above receives strings rather than the original cell
+                    ' types.
+                    arr(i) = DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(i).Value & ""
+                Next
+
+                For j = 1 To 1
+                    ' On the first row, Rows(-1) throws here before any cell is written, so the
+                    ' grid stays unchanged. With no current cell, the exception comes earlier,
+                    ' also before any write.
+                    DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(j).Value = DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex - 1).Cells(j).Value
+                Next j
+
+                For j = 1 To 1
+                    ' This writes the buffered values into the row above, which completes the
+                    ' exchange.
+                    DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex - 1).Cells(j).Value = arr(j)
+                Next j
+                ' The selection follows the moved data and keeps its column, so repeated clicks
+                ' keep moving the same row up.
+                DataGridViewX2.CurrentCell = DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex - 1).Cells(DataGridViewX2.CurrentCell.ColumnIndex)
+
+            Catch ex As Exception
+
+            End Try
+        ElseIf name = "puntlassen" Then
+            Try
+
+                Dim arr(2) As String
+                Dim i As Integer
+                Dim j As Integer
+
+                For i = 1 To 2
+                    arr(i) = DataGridViewX1.Rows(DataGridViewX1.CurrentCell.RowIndex).Cells(i).Value & ""
+                Next
+
+                For j = 1 To 2
+                    DataGridViewX1.Rows(DataGridViewX1.CurrentCell.RowIndex).Cells(j).Value = DataGridViewX1.Rows(DataGridViewX1.CurrentCell.RowIndex - 1).Cells(j).Value
+                Next j
+
+                For j = 1 To 2
+                    DataGridViewX1.Rows(DataGridViewX1.CurrentCell.RowIndex - 1).Cells(j).Value = arr(j)
+                Next j
+                DataGridViewX1.CurrentCell = DataGridViewX1.Rows(DataGridViewX1.CurrentCell.RowIndex - 1).Cells(DataGridViewX1.CurrentCell.ColumnIndex)
+
+            Catch ex As Exception
+
+            End Try
+        ElseIf name = "uitlijnen" Then
+            Try
+
+                Dim arr(21) As String
+                Dim i As Integer
+                Dim j As Integer
+
+                For i = 1 To 21
+                    arr(i) = DataGridViewX3.Rows(DataGridViewX3.CurrentCell.RowIndex).Cells(i).Value & ""
+                Next
+
+                For j = 1 To 21
+                    DataGridViewX3.Rows(DataGridViewX3.CurrentCell.RowIndex).Cells(j).Value = DataGridViewX3.Rows(DataGridViewX3.CurrentCell.RowIndex - 1).Cells(j).Value
+                Next j
+
+                For j = 1 To 21
+                    DataGridViewX3.Rows(DataGridViewX3.CurrentCell.RowIndex - 1).Cells(j).Value = arr(j)
+                Next j
+                DataGridViewX3.CurrentCell = DataGridViewX3.Rows(DataGridViewX3.CurrentCell.RowIndex - 1).Cells(DataGridViewX3.CurrentCell.ColumnIndex)
+
+            Catch ex As Exception
+
+            End Try
+        ElseIf name = "positie" Then
+            Try
+
+                Dim arr(6) As String
+                Dim i As Integer
+                Dim j As Integer
+
+                For i = 1 To 6
+                    arr(i) = DataGridViewX4.Rows(DataGridViewX4.CurrentCell.RowIndex).Cells(i).Value & ""
+                Next
+
+                For j = 1 To 6
+                    DataGridViewX4.Rows(DataGridViewX4.CurrentCell.RowIndex).Cells(j).Value = DataGridViewX4.Rows(DataGridViewX4.CurrentCell.RowIndex - 1).Cells(j).Value
+                Next j
+
+                For j = 1 To 6
+                    DataGridViewX4.Rows(DataGridViewX4.CurrentCell.RowIndex - 1).Cells(j).Value = arr(j)
+                Next j
+                DataGridViewX4.CurrentCell = DataGridViewX4.Rows(DataGridViewX4.CurrentCell.RowIndex - 1).Cells(DataGridViewX4.CurrentCell.ColumnIndex)
+
+            Catch ex As Exception
+
+            End Try
+        ElseIf name = "bewerking" Then
+            Try
+
+                Dim arr(13) As String
+                Dim i As Integer
+                Dim j As Integer
+
+                For i = 1 To 13
+                    arr(i) = DataGridViewX5.Rows(DataGridViewX5.CurrentCell.RowIndex).Cells(i).Value & ""
+                Next
+
+                For j = 1 To 13
+                    DataGridViewX5.Rows(DataGridViewX5.CurrentCell.RowIndex).Cells(j).Value = DataGridViewX5.Rows(DataGridViewX5.CurrentCell.RowIndex - 1).Cells(j).Value
+                Next j
+
+                For j = 1 To 13
+                    DataGridViewX5.Rows(DataGridViewX5.CurrentCell.RowIndex - 1).Cells(j).Value = arr(j)
+                Next j
+                DataGridViewX5.CurrentCell = DataGridViewX5.Rows(DataGridViewX5.CurrentCell.RowIndex - 1).Cells(DataGridViewX5.CurrentCell.ColumnIndex)
+
+            Catch ex As Exception
+
+            End Try
+        ElseIf name = "plakplaat" Then
+            Try
+
+                Dim arr(13) As String
+                Dim i As Integer
+                Dim j As Integer
+
+                For i = 1 To 13
+                    arr(i) = DataGridViewX6.Rows(DataGridViewX6.CurrentCell.RowIndex).Cells(i).Value & ""
+                Next
+
+                For j = 1 To 13
+                    DataGridViewX6.Rows(DataGridViewX6.CurrentCell.RowIndex).Cells(j).Value = DataGridViewX6.Rows(DataGridViewX6.CurrentCell.RowIndex - 1).Cells(j).Value
+                Next j
+
+                For j = 1 To 13
+                    DataGridViewX6.Rows(DataGridViewX6.CurrentCell.RowIndex - 1).Cells(j).Value = arr(j)
+                Next j
+                DataGridViewX6.CurrentCell = DataGridViewX6.Rows(DataGridViewX6.CurrentCell.RowIndex - 1).Cells(DataGridViewX6.CurrentCell.ColumnIndex)
+
+            Catch ex As Exception
+
+            End Try
+        ElseIf name = "opvulling" Then
+            Try
+
+                Dim arr(6) As String
+                Dim i As Integer
+                Dim j As Integer
+
+                For i = 1 To 6
+                    arr(i) = DataGridViewX7.Rows(DataGridViewX7.CurrentCell.RowIndex).Cells(i).Value & ""
+                Next
+
+                For j = 1 To 6
+                    DataGridViewX7.Rows(DataGridViewX7.CurrentCell.RowIndex).Cells(j).Value = DataGridViewX7.Rows(DataGridViewX7.CurrentCell.RowIndex - 1).Cells(j).Value
+                Next j
+
+                For j = 1 To 6
+                    DataGridViewX7.Rows(DataGridViewX7.CurrentCell.RowIndex - 1).Cells(j).Value = arr(j)
+                Next j
+                DataGridViewX7.CurrentCell = DataGridViewX7.Rows(DataGridViewX7.CurrentCell.RowIndex - 1).Cells(DataGridViewX7.CurrentCell.ColumnIndex)
+
+            Catch ex As Exception
+
+            End Try
+        End If
+    End Sub
+
+End Class

@@ -1,0 +1,50 @@
+Partial Class frmMain
+    Inherits DevComponents.DotNetBar.Office2007RibbonForm
+
+    Friend WithEvents 乙供电工TableAdapter As ribbonpad.aisbdDataSetTableAdapters.乙供电工TableAdapter
+    Friend WithEvents 乙供木工BindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents 乙供木工TableAdapter As ribbonpad.aisbdDataSetTableAdapters.乙供木工TableAdapter
+    Friend WithEvents 乙供瓦工BindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents 乙供瓦工TableAdapter As ribbonpad.aisbdDataSetTableAdapters.乙供瓦工TableAdapter
+    Friend WithEvents 乙供普工BindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents 乙供普工TableAdapter As ribbonpad.aisbdDataSetTableAdapters.乙供普工TableAdapter
+    Friend WithEvents 乙供油漆工BindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents 乙供油漆工TableAdapter As ribbonpad.aisbdDataSetTableAdapters.乙供油漆工TableAdapter
+    Friend WithEvents 乙供其他工BindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents 乙供其他工TableAdapter As ribbonpad.aisbdDataSetTableAdapters.乙供其他工TableAdapter
+    Friend WithEvents BackgroundWorker1 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents BackgroundWorker2 As System.ComponentModel.BackgroundWorker
+    Friend WithEvents ButtonItem83 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem92 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem119 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem150 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem122 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem123 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem124 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem125 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem172 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem173 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem174 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem175 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem176 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem177 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem178 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem179 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem180 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem181 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem182 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem183 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem184 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem185 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem186 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem187 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem188 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem189 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem151 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem190 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem191 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem192 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem193 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem194 As DevComponents.DotNetBar.ButtonItem
+    Friend WithEvents ButtonItem195 As DevComponents.DotNetBar.ButtonItem
+End Class
