@@ -893,6 +893,7 @@ Partial Class frmMain
         Me.SuperTabControlPanel3.Controls.Add(Me.RichTextBox6)
         Me.SuperTabControlPanel4.Controls.Add(Me.RichTextBox8)
         Me.SuperTabControlPanel5.Controls.Add(Me.ReportViewer1)
+        Me.DataGridViewX3.AllowUserToAddRows = False
         Me.DataGridViewX3.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridViewX3.Name = "DataGridViewX3"
         Me.RichTextBox5.ContextMenuStrip = Me.ContextMenuStrip1
@@ -908,8 +909,10 @@ Partial Class frmMain
         'TabControlPanel2 (块,文字,多段线,标注选项卡): the category grid (DataGridViewX6, or DataGridViewX17 in its place), its sheets below, the outline at the left
         '
         Me.TabControlPanel2.Controls.AddRange(New System.Windows.Forms.Control() {Me.DataGridViewX6, Me.DataGridViewX17, Me.SuperTabControl11, Me.TreeView5})
+        Me.DataGridViewX6.AllowUserToAddRows = False
         Me.DataGridViewX6.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridViewX6.Name = "DataGridViewX6"
+        Me.DataGridViewX17.AllowUserToAddRows = False
         Me.DataGridViewX17.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridViewX17.Name = "DataGridViewX17"
         Me.DataGridViewX17.Visible = False
@@ -923,6 +926,7 @@ Partial Class frmMain
         Me.SuperTabControlPanel6.Controls.Add(Me.DataGridViewX7)
         Me.SuperTabControlPanel6.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SuperTabControlPanel6.TabItem = Me.SuperTabItem59
+        Me.DataGridViewX7.AllowUserToAddRows = False
         Me.DataGridViewX7.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridViewX7.Name = "DataGridViewX7"
         Me.SuperTabItem60.AttachedControl = Me.SuperTabControlPanel7
@@ -930,6 +934,7 @@ Partial Class frmMain
         Me.SuperTabControlPanel7.Controls.Add(Me.DataGridViewX8)
         Me.SuperTabControlPanel7.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SuperTabControlPanel7.TabItem = Me.SuperTabItem60
+        Me.DataGridViewX8.AllowUserToAddRows = False
         Me.DataGridViewX8.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridViewX8.Name = "DataGridViewX8"
         Me.SuperTabItem61.AttachedControl = Me.SuperTabControlPanel8
@@ -937,6 +942,7 @@ Partial Class frmMain
         Me.SuperTabControlPanel8.Controls.Add(Me.DataGridViewX9)
         Me.SuperTabControlPanel8.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SuperTabControlPanel8.TabItem = Me.SuperTabItem61
+        Me.DataGridViewX9.AllowUserToAddRows = False
         Me.DataGridViewX9.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridViewX9.Name = "DataGridViewX9"
         Me.SuperTabItem62.AttachedControl = Me.SuperTabControlPanel9
@@ -944,6 +950,7 @@ Partial Class frmMain
         Me.SuperTabControlPanel9.Controls.Add(Me.DataGridViewX10)
         Me.SuperTabControlPanel9.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SuperTabControlPanel9.TabItem = Me.SuperTabItem62
+        Me.DataGridViewX10.AllowUserToAddRows = False
         Me.DataGridViewX10.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridViewX10.Name = "DataGridViewX10"
         Me.SuperTabItem63.AttachedControl = Me.SuperTabControlPanel10
@@ -951,6 +958,7 @@ Partial Class frmMain
         Me.SuperTabControlPanel10.Controls.Add(Me.DataGridViewX11)
         Me.SuperTabControlPanel10.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SuperTabControlPanel10.TabItem = Me.SuperTabItem63
+        Me.DataGridViewX11.AllowUserToAddRows = False
         Me.DataGridViewX11.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridViewX11.Name = "DataGridViewX11"
         Me.SuperTabItem64.AttachedControl = Me.SuperTabControlPanel11
@@ -958,6 +966,7 @@ Partial Class frmMain
         Me.SuperTabControlPanel11.Controls.Add(Me.DataGridViewX12)
         Me.SuperTabControlPanel11.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SuperTabControlPanel11.TabItem = Me.SuperTabItem64
+        Me.DataGridViewX12.AllowUserToAddRows = False
         Me.DataGridViewX12.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridViewX12.Name = "DataGridViewX12"
         Me.SuperTabItem65.AttachedControl = Me.SuperTabControlPanel12
@@ -965,6 +974,7 @@ Partial Class frmMain
         Me.SuperTabControlPanel12.Controls.Add(Me.DataGridViewX13)
         Me.SuperTabControlPanel12.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SuperTabControlPanel12.TabItem = Me.SuperTabItem65
+        Me.DataGridViewX13.AllowUserToAddRows = False
         Me.DataGridViewX13.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridViewX13.Name = "DataGridViewX13"
         Me.SuperTabItem66.AttachedControl = Me.SuperTabControlPanel13
@@ -972,6 +982,7 @@ Partial Class frmMain
         Me.SuperTabControlPanel13.Controls.Add(Me.DataGridViewX14)
         Me.SuperTabControlPanel13.Dock = System.Windows.Forms.DockStyle.Fill
         Me.SuperTabControlPanel13.TabItem = Me.SuperTabItem66
+        Me.DataGridViewX14.AllowUserToAddRows = False
         Me.DataGridViewX14.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridViewX14.Name = "DataGridViewX14"
         '
@@ -984,8 +995,10 @@ Partial Class frmMain
         'TabControlPanel4 (基本工程量): the parameter files and the formula sheet
         '
         Me.TabControlPanel4.Controls.AddRange(New System.Windows.Forms.Control() {Me.DataGridViewX16, Me.DataGridViewX18})
+        Me.DataGridViewX16.AllowUserToAddRows = False
         Me.DataGridViewX16.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DataGridViewX16.Name = "DataGridViewX16"
+        Me.DataGridViewX18.AllowUserToAddRows = False
         Me.DataGridViewX18.Dock = System.Windows.Forms.DockStyle.Left
         Me.DataGridViewX18.Name = "DataGridViewX18"
         Me.DataGridViewX18.Size = New System.Drawing.Size(240, 400)

@@ -38,7 +38,6 @@ Public Class DatabaseTests
         main.ButtonItem87.PerformClick()
         main.DataGridViewX16.Rows.Clear()
         choose()
-        ' (The sheet's blank entry row is saved too, as an empty line.)
         Dim saved As IEnumerable(Of DataGridViewRow) = main.DataGridViewX16.Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.Cells(2).Value & "" <> "")
         Assert.Equal({"1 2*3 m2 ", "2 0.5*0.5*3 m3 改", "3 0.3*0.6*6 m3 "}, saved.Select(Function(r) CStr(r.Cells(0).Value & " " & r.Cells(2).Value & " " & r.Cells(3).Value & " " & r.Cells(5).Value)).ToArray())
         main.Close()

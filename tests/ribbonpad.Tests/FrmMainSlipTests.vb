@@ -143,6 +143,20 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
+    ' frmMain.20.vb:437-447: a ticked property's sheet line, numbered 1, gets its formula and
+    ' result (the sheets kept a blank entry line, which took the number and the two cells).
+    <Fact>
+    Public Sub TickedPropertyLineGetsItsFormulaAndResult()
+        Dim main As frmMain = OpenMainWindow()
+        main.TabControl1.SelectedTab = main.TabItem2
+        Dim cells(25) As Object
+        cells(0) = "1.1" : cells(1) = False : cells(2) = False : cells(3) = "管" : cells(16) = "300" : cells(20) = "管道"
+        main.DataGridViewX6.Rows.Add(cells)
+        ClickCell(main.DataGridViewX6, 2, 0)
+        Assert.Equal({"1", "管", "3", "3"}, {0, 1, 7, 8}.Select(Function(i) Column(main.DataGridViewX11, i).Single()).ToArray())
+        main.Close()
+    End Sub
+
     ' frmMain.25.vb: rows marked 失效 (DY失效) lose the mark by 全部恢复 and by 恢复 on selected cells,
     ' and the pages (上一个, 下一个) show them grey (those four tested the prefix DY有效, never written).
     <Fact>

@@ -64,7 +64,7 @@ Public Class MainWindowTests
         main.DataGridViewX7.Rows.Add("1", "管道")
         EditCell(main.DataGridViewX2, 1, 0, "垫层")
         Assert.Equal("请重新生成序列！", main.LabelItem7.Text)
-        Assert.Equal(1, main.DataGridViewX7.Rows.Count)
+        Assert.Equal(0, main.DataGridViewX7.Rows.Count)
         Assert.True(main.ChangePending)
         main.Close()
     End Sub
