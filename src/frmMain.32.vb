@@ -88,8 +88,8 @@ Partial Public Class frmMain
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(Application.StartupPath & "\檔案儲存\", _
           FileIO.SearchOption.SearchAllSubDirectories, "*.mdb")
 
-            ' The deletions run before the copy below, so the newly copied file is not removed.
-            My.Computer.FileSystem.DeleteFile(foundFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
+            ' The deletions run before the copy below, which reads 範例檔.mdb, so that file is kept.
+            If Path.GetFileNameWithoutExtension(foundFile) <> "範例檔" Then My.Computer.FileSystem.DeleteFile(foundFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.DeletePermanently)
 
         Next
 

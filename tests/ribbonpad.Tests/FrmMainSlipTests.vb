@@ -224,6 +224,25 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
+    ' frmMain.32.vb: 删除参数文件 deletes the chosen parameter file (My.Computer's DeleteFile threw
+    ' on a file under Mono); 恢复示例参数 makes the sample 參數範例 again from 範例檔 (it deleted 範例檔 first).
+    <Fact>
+    Public Sub ParameterFileIsDeletedAndTheSampleRestored()
+        Dim main As frmMain = OpenMainWindow()
+        Dim folder As String = Path.Combine(Application.StartupPath, "檔案儲存")
+        File.Copy(Path.Combine(folder, "範例檔.mdb"), Path.Combine(folder, "旧参数.mdb"), True)
+        main.ButtonItem86.PerformClick()
+        Dim row As Integer = Array.IndexOf(Column(main.DataGridViewX18, 1), "旧参数")
+        main.DataGridViewX18.CurrentCell = main.DataGridViewX18.Rows(row).Cells(1)
+        Raise(main.DataGridViewX18, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(1, row, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
+        main.ButtonItem89.PerformClick()
+        Assert.Equal({"範例檔"}, Column(main.DataGridViewX18, 1))
+        main.ButtonItem90.PerformClick()
+        Assert.Equal({"參數範例", "範例檔"}, Column(main.DataGridViewX18, 1).OrderBy(Function(n) n, StringComparer.Ordinal))
+        File.Delete(Path.Combine(folder, "參數範例.mdb"))
+        main.Close()
+    End Sub
+
     ' frmMain.15.vb:94-108: 打开文本 and 保存文本 act on the editor that had the focus (the codes
     ' set and the codes tested differed, so both did nothing).
     <Fact>
