@@ -143,6 +143,20 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
+    ' frmMain.20.vb:437-447: a ticked property's sheet line, numbered 1, gets its formula and
+    ' result (the sheets kept a blank entry line, which took the number and the two cells).
+    <Fact>
+    Public Sub TickedPropertyLineGetsItsFormulaAndResult()
+        Dim main As frmMain = OpenMainWindow()
+        main.TabControl1.SelectedTab = main.TabItem2
+        Dim cells(25) As Object
+        cells(0) = "1.1" : cells(1) = False : cells(2) = False : cells(3) = "管" : cells(16) = "300" : cells(20) = "管道"
+        main.DataGridViewX6.Rows.Add(cells)
+        ClickCell(main.DataGridViewX6, 2, 0)
+        Assert.Equal({"1", "管", "3", "3"}, {0, 1, 7, 8}.Select(Function(i) Column(main.DataGridViewX11, i).Single()).ToArray())
+        main.Close()
+    End Sub
+
     ' frmMain.25.vb: rows marked 失效 (DY失效) lose the mark by 全部恢复 and by 恢复 on selected cells,
     ' and the pages (上一个, 下一个) show them grey (those four tested the prefix DY有效, never written).
     <Fact>
@@ -207,6 +221,25 @@ Public Class FrmMainSlipTests
         main.ButtonItem80.PerformClick()
         Assert.Equal("全壹佰贰拾叁元整", sheet.Rows(11).Cells(4).Value)
         CloseAlerts()
+        main.Close()
+    End Sub
+
+    ' frmMain.32.vb: 删除参数文件 deletes the chosen parameter file (My.Computer's DeleteFile threw
+    ' on a file under Mono); 恢复示例参数 makes the sample 參數範例 again from 範例檔 (it deleted 範例檔 first).
+    <Fact>
+    Public Sub ParameterFileIsDeletedAndTheSampleRestored()
+        Dim main As frmMain = OpenMainWindow()
+        Dim folder As String = Path.Combine(Application.StartupPath, "檔案儲存")
+        File.Copy(Path.Combine(folder, "範例檔.mdb"), Path.Combine(folder, "旧参数.mdb"), True)
+        main.ButtonItem86.PerformClick()
+        Dim row As Integer = Array.IndexOf(Column(main.DataGridViewX18, 1), "旧参数")
+        main.DataGridViewX18.CurrentCell = main.DataGridViewX18.Rows(row).Cells(1)
+        Raise(main.DataGridViewX18, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(1, row, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)))
+        main.ButtonItem89.PerformClick()
+        Assert.Equal({"範例檔"}, Column(main.DataGridViewX18, 1))
+        main.ButtonItem90.PerformClick()
+        Assert.Equal({"參數範例", "範例檔"}, Column(main.DataGridViewX18, 1).OrderBy(Function(n) n, StringComparer.Ordinal))
+        File.Delete(Path.Combine(folder, "參數範例.mdb"))
         main.Close()
     End Sub
 
