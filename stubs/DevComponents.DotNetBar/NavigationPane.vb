@@ -102,6 +102,11 @@ Namespace DevComponents.DotNetBar
             MyBase.SetBoundsCore(x, y, width, height, specified)
         End Sub
 
+        ''' <summary>While folded, the form's autoscale leaves the width alone (the strip's scaled width is no open width).</summary>
+        Protected Overrides Sub ScaleControl(ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+            MyBase.ScaleControl(factor, If(m_folded, specified And Not BoundsSpecified.Width, specified))
+        End Sub
+
         Protected Overrides Sub OnControlAdded(ByVal e As ControlEventArgs)
             MyBase.OnControlAdded(e)
             ' The title and the button bar dock first; the pages fill what is left between them.

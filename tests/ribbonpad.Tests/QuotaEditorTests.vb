@@ -143,6 +143,17 @@ Public Class QuotaEditorTests
         Assert.Equal("钢钉", OpenQuotaEditor(False).DataGridViewX6.Rows(0).Cells(1).Value)
     End Sub
 
+    ' The catalogue pane, opened by a click on its title once the editor is shown, takes its
+    ' designed width (the form's autoscale ran while it was folded).
+    <Fact>
+    Public Sub CataloguePaneOpensAtItsDesignedWidth()
+        Dim editor As Form1 = OpenQuotaEditor()
+        ShowTab(editor, editor.TabItem3)
+        Raise(editor.NavigationPane2.TitlePanel, "OnClick", EventArgs.Empty)
+        Assert.Equal(241, editor.NavigationPane2.Width)
+        editor.Close()
+    End Sub
+
     ' The 定额 tab with the catalogue pane open and the tree's top level chosen (its levels loaded).
     Private Shared Function OpenCatalogueRoot(ByVal editor As Form1) As TreeNode
         ShowTab(editor, editor.TabItem3)
