@@ -174,10 +174,19 @@ Namespace DevComponents.DotNetBar
         End Sub
 
         Friend Overrides Function CreateView() As Control
-            Dim view As New Button With {.AutoSize = True, .TextImageRelation = TextImageRelation.ImageAboveText}
+            Dim view As New ItemButton With {.AutoSize = True, .TextImageRelation = TextImageRelation.ImageAboveText}
             AddHandler view.Click, Sub() Press()
             Return view
         End Function
+
+        ''' <summary>The button that shows the item: as DotNetBar's items, it takes no focus, so the focused editor keeps it.</summary>
+        Private Class ItemButton
+            Inherits Button
+
+            Public Sub New()
+                SetStyle(ControlStyles.Selectable, False)
+            End Sub
+        End Class
 
         Friend Overrides Sub UpdateView(ByVal view As Control)
             MyBase.UpdateView(view)

@@ -129,6 +129,18 @@ Friend Module ProgramHost
         Raise(grid, "OnMouseClick", e)
     End Sub
 
+    ''' <summary>
+    ''' A left click at a point of a control as the mouse makes it: the button's down and up messages
+    ''' go to the control's window, so that the control takes the focus as on a real click, if it takes any.
+    ''' </summary>
+    Friend Sub MouseClick(ByVal target As Control, ByVal point As Point)
+        Dim wndProc As Reflection.MethodInfo = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Dim position As New IntPtr(point.Y << 16 Or point.X)
+        wndProc.Invoke(target, New Object() {Message.Create(target.Handle, &H201, New IntPtr(1), position)})
+        wndProc.Invoke(target, New Object() {Message.Create(target.Handle, &H202, IntPtr.Zero, position)})
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Types a text into a grid cell through its editing control, as the user edits it.</summary>
     Friend Sub EditCell(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer, ByVal text As String)
         grid.CurrentCell = grid.Rows(row).Cells(column)
