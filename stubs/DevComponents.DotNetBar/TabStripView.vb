@@ -1,5 +1,6 @@
 ' Stand-in for the DotNetBar control suite, written for ribbonpad: the strip of tab captions that
-' TabControl and RibbonControl show along their top edge. A click on a caption selects that tab.
+' TabControl and RibbonControl show along their top edge, in as many rows as they need. A click on
+' a caption selects that tab.
 
 Namespace DevComponents.DotNetBar
 
@@ -17,7 +18,7 @@ Namespace DevComponents.DotNetBar
             SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.UserPaint Or
                      ControlStyles.AllPaintingInWmPaint, True)
             Dock = DockStyle.Top
-            Height = 24
+            AutoSize = True
         End Sub
 
         Friend Sub SetTabs(ByVal texts As IEnumerable(Of String), ByVal selected As Integer)
@@ -27,15 +28,34 @@ Namespace DevComponents.DotNetBar
             Invalidate()
         End Sub
 
+        ''' <summary>As high as the rows of captions in the given width.</summary>
+        Public Overrides Function GetPreferredSize(ByVal proposedSize As Size) As Size
+            Return New Size(proposedSize.Width, Arrange(proposedSize.Width) + 22)
+        End Function
+
+        ' Puts the captions' boxes side by side, a caption that would pass the given width starting
+        ' a new row; gives the top of the last row.
+        Private Function Arrange(ByVal width As Integer) As Integer
+            m_bounds.Clear()
+            Dim x As Integer = 2, y As Integer = 2
+            For Each text As String In m_texts
+                Dim textWidth As Integer = TextRenderer.MeasureText(If(text, ""), Font).Width + 16
+                If x > 2 AndAlso x + textWidth > width Then
+                    x = 2
+                    y += 23
+                End If
+                m_bounds.Add(New Rectangle(x, y, textWidth, 22))
+                x += textWidth + 1
+            Next
+            Return y
+        End Function
+
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
             MyBase.OnPaint(e)
-            m_bounds.Clear()
-            Dim x As Integer = 2
+            Arrange(Width)
             For i As Integer = 0 To m_texts.Count - 1
                 Dim text As String = If(m_texts(i), "")
-                Dim width As Integer = TextRenderer.MeasureText(text, Font).Width + 16
-                Dim box As New Rectangle(x, 2, width, Height - 2)
-                m_bounds.Add(box)
+                Dim box As Rectangle = m_bounds(i)
                 Dim back As Color = If(i = m_selected, SystemColors.Window, SystemColors.ControlLight)
                 Using brush As New SolidBrush(back)
                     e.Graphics.FillRectangle(brush, box)
@@ -43,7 +63,6 @@ Namespace DevComponents.DotNetBar
                 e.Graphics.DrawRectangle(SystemPens.ControlDark, box.X, box.Y, box.Width - 1, box.Height - 1)
                 TextRenderer.DrawText(e.Graphics, text, Font, box, ForeColor,
                                       TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
-                x += width + 1
             Next
             e.Graphics.DrawLine(SystemPens.ControlDark, 0, Height - 1, Width, Height - 1)
         End Sub

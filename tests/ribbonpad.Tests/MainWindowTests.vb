@@ -292,6 +292,21 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
+    ' TabControl1's 33 captions all lie in the window: the last one, the first met from the strip's
+    ' bottom right corner leftwards, is selected by a click on it.
+    <Fact>
+    Public Sub LastTabIsSelectedByAClickOnItsCaption()
+        Dim main As frmMain = OpenMainWindow()
+        Dim strip As Control = main.TabControl1.GetChildAtPoint(New Point(5, 5), GetChildAtPointSkip.Invisible)
+        Dim x As Integer = strip.Width
+        Do While main.TabControl1.SelectedTab Is main.TabItem7 AndAlso x > 0
+            x -= 10
+            MouseClick(strip, New Point(x, strip.Height - 8))
+        Loop
+        Assert.Same(main.TabItem33, main.TabControl1.SelectedTab)
+        main.Close()
+    End Sub
+
     ' frmMain.31.vb: 保存为模板 asks where to save the formula sheet.
     <Fact>
     Public Sub SavingTemplateAsksForFile()
