@@ -15,7 +15,9 @@ Namespace Microsoft.Reporting.WinForms
         Inherits UserControl
 
         Private _localReport As New LocalReport()
-        Private ReadOnly _page As New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True}
+        ' Never narrower than a scroll bar: on a hidden tab the viewer may be laid out 0 wide, and
+        ' Mono's AutoScroll then sets a scroll value out of range when the page is shown.
+        Private ReadOnly _page As New Panel With {.Dock = DockStyle.Fill, .AutoScroll = True, .MinimumSize = New Size(100, 0)}
 
         Public Sub New()
             Controls.Add(_page)

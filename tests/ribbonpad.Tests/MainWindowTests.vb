@@ -262,12 +262,14 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.30.vb: a 乙供 shortcut selects its report and shows the report page.
+    ' frmMain.30.vb: a 乙供 shortcut, first after the start, selects its report and shows the report
+    ' page, and the program goes on.
     <Fact>
     Public Sub SupplyShortcutShowsItsReport()
         Dim main As frmMain = OpenMainWindow()
         main.ButtonItem46.PerformClick()
         Application.DoEvents()
+        Assert.True(main.Visible)
         Assert.Same(main.TabItem3, main.TabControl1.SelectedTab)
         Assert.Equal("表1-5 乙供人工工资价格表", main.TreeView4.SelectedNode.Text)
         Assert.Equal("ribbonpad.乙供人工明细表.rdlc", main.ReportViewer58.LocalReport.ReportEmbeddedResource)
