@@ -2,7 +2,7 @@
 ' written for ribbonpad. It runs the VBScript that ribbonpad hands it: functions such as
 ' "function f() f = <expression> end function", added with AddCode and called with Run. An
 ' expression holds numbers, variables (Empty until assigned), parentheses, the arithmetic operators
-' with VBScript's precedence (unary - and + first, then ^, * and /, \, Mod, + and -) and the
+' with VBScript's precedence (^ first, then unary - and +, * and /, \, Mod, + and -) and the
 ' VBScript math functions Abs, Atn, CDbl, Cos, Exp, Fix, Int, Log, Round, Sgn, Sin, Sqr and Tan.
 ' Errors are raised as the script control raises them: syntax errors from AddCode; division by
 ' zero, overflow, an invalid argument or an unknown function from Run.
@@ -84,7 +84,7 @@ Namespace MSScriptControl
         Private Class Parser
 
             ' Binary operators from the loosest to the tightest; each level is evaluated from left to
-            ' right, and the unary - and + bind tighter than all of them, so -2^2 is 4.
+            ' right, and the unary - and + bind tighter than all of them but ^, so -2^2 is -4.
             Private Shared ReadOnly Levels()() As String = {
                 New String() {"+", "-"}, New String() {"mod"}, New String() {"\"}, New String() {"*", "/"}, New String() {"^"}}
 
@@ -219,12 +219,13 @@ Namespace MSScriptControl
                 Return left
             End Function
 
-            ' - sign | + sign | number | ( expression ) | name [( [expression {, expression}] )]
+            ' - power | + power | number | ( expression ) | name [( [expression {, expression}] )],
+            ' where power is the ^ level.
             Private Function ParseSign() As Expr
                 If IsSymbol("-") OrElse IsSymbol("+") Then
                     Dim negate As Boolean = IsSymbol("-")
                     _pos += 1
-                    Dim operand As Expr = ParseSign()
+                    Dim operand As Expr = ParseExpression(Levels.Length - 1)
                     If negate Then Return Function(v) -Num(operand(v))
                     Return operand
                 End If

@@ -18,6 +18,7 @@ Public Class FormulaAndCadTests
     <Theory>
     <InlineData("长*8*1.8", "180", "4500")>
     <InlineData("-(长+2.5)/3", "-5", "-125")>
+    <InlineData("2*-3^2", "-18", "-450")>
     <InlineData("长*(8", "0", "0")>
     Public Sub ProjectGridFormulaGivesQuantity(ByVal formula As String, ByVal quantity As String, ByVal total As String)
         Dim main As frmMain = OpenMainWindow()
