@@ -262,15 +262,50 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.30.vb: a 乙供 shortcut selects its report and shows the report page.
+    ' frmMain.30.vb: a 乙供 shortcut, first after the start, selects its report and shows the report
+    ' page, and the program goes on.
     <Fact>
     Public Sub SupplyShortcutShowsItsReport()
         Dim main As frmMain = OpenMainWindow()
         main.ButtonItem46.PerformClick()
         Application.DoEvents()
+        Assert.True(main.Visible)
         Assert.Same(main.TabItem3, main.TabControl1.SelectedTab)
         Assert.Equal("表1-5 乙供人工工资价格表", main.TreeView4.SelectedNode.Text)
         Assert.Equal("ribbonpad.乙供人工明细表.rdlc", main.ReportViewer58.LocalReport.ReportEmbeddedResource)
+        main.Close()
+    End Sub
+
+    ' frmMain.26.vb: the ribbon's 剪切, clicked, cuts the selection of the focused 备注 box (the
+    ' button takes no focus); the box's menu 粘贴 puts it back (Mono's paste adds a line end).
+    <Fact>
+    Public Sub RibbonCutActsOnTheFocusedBox()
+        Dim main As frmMain = OpenMainWindow()
+        main.TabControl1.SelectedTab = main.TabItem8
+        Member(Of DevComponents.DotNetBar.RibbonControl)(main, "ribbonControl1").SelectedRibbonTabItem = main.RibbonTabItem8
+        main.RichTextBox7.Focus()
+        main.RichTextBox7.Text = "M7.5 mortar"
+        main.RichTextBox7.Select(4, 7)
+        Dim cut As Control = main.RibbonBar10.Controls.OfType(Of FlowLayoutPanel)().Single().Controls.Cast(Of Control)().Single(Function(c) c.Text = "剪切")
+        MouseClick(cut, New Point(5, 5))
+        Assert.Equal("M7.5", main.RichTextBox7.Text)
+        main.粘贴ToolStripMenuItem.PerformClick()
+        Assert.StartsWith("M7.5 mortar", main.RichTextBox7.Text)
+        main.Close()
+    End Sub
+
+    ' TabControl1's 33 captions all lie in the window: the last one, the first met from the strip's
+    ' bottom right corner leftwards, is selected by a click on it.
+    <Fact>
+    Public Sub LastTabIsSelectedByAClickOnItsCaption()
+        Dim main As frmMain = OpenMainWindow()
+        Dim strip As Control = main.TabControl1.GetChildAtPoint(New Point(5, 5), GetChildAtPointSkip.Invisible)
+        Dim x As Integer = strip.Width
+        Do While main.TabControl1.SelectedTab Is main.TabItem7 AndAlso x > 0
+            x -= 10
+            MouseClick(strip, New Point(x, strip.Height - 8))
+        Loop
+        Assert.Same(main.TabItem33, main.TabControl1.SelectedTab)
         main.Close()
     End Sub
 
