@@ -34,12 +34,18 @@ Namespace DevComponents.DotNetBar
         End Sub
     End Class
 
-    ''' <summary>The page of a ribbon tab: a Panel that fills the ribbon under the tab strip.</summary>
+    ''' <summary>
+    ''' The page of a ribbon tab: a Panel that fills the ribbon under the tab strip, scrolling its bars
+    ''' sideways where the window is narrower than they are.
+    ''' </summary>
     Public Class RibbonPanel
         Inherits Panel
 
         Public Sub New()
             Dock = DockStyle.Fill
+            AutoScroll = True
+            ' Never narrower than a scroll bar: laid out hidden, Mono's AutoScroll sets a value out of range.
+            MinimumSize = New Size(100, 60)
         End Sub
     End Class
 
