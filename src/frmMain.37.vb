@@ -17,7 +17,7 @@ Partial Public Class frmMain
 
     '撤销保存：每次编辑后留下项目表的副本
     Public Sub chexiao_baocun()
-        chexiao_biao = biao.Copy()
+        chexiao_biao = If(biao Is Nothing, Nothing, biao.Copy())
     End Sub
 
     '保存工程：项目表写入工程文件（LabelItem6）的 gclys 表

@@ -69,6 +69,14 @@ Public Class MembersTests
     End Sub
 
     <Fact>
+    Public Sub DeleteRows_WithNoProjectOpen_LeavesNoUndoSnapshot()
+        Dim main = OpenMainWindow()
+        main.ButtonItem25.PerformClick()
+        Assert.Null(main.chexiao_biao)
+        main.Close()
+    End Sub
+
+    <Fact>
     Public Sub FormulaLine_GoesInBelowTheCurrentRow()
         Dim main = OpenProject()
         main.DataGridViewX4.Rows.Add(True, "L", "2*3", "", "外墙抹灰", "", "")
