@@ -588,7 +588,7 @@ Partial Class frmMain
         Me.NavigationPane2.NavigationBarHeight = 96
         Me.NavigationPane2.Size = New System.Drawing.Size(230, 600)
         Me.NavigationPane2.TitlePanel.Text = "导航"
-        Me.ButtonItem95.Checked = True
+        Me.ButtonItem94.Checked = True
         Me.NavigationPanePanel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.NavigationPanePanel1.Name = "NavigationPanePanel1"
         Me.NavigationPanePanel1.ParentItem = Me.ButtonItem94

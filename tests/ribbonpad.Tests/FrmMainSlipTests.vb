@@ -38,9 +38,23 @@ Public Class FrmMainSlipTests
         main.TreeView1.SelectedNode = r
         Assert.Equal({6, 8}, {j.SelectedImageIndex, r.SelectedImageIndex})
         File.Delete(Path.Combine(Application.StartupPath, "password.MDB"))
-        Dim leaf As TreeNode = main.TreeView1.Nodes.Add("110000000", "110000000")
+        Dim leaf As TreeNode = main.TreeView1.Nodes.Add("[M001]", "底座")
         MustReturn(Sub() main.TreeView1.SelectedNode = leaf)
-        Assert.Equal({"平整场地", "挖基础土方"}, leaf.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray())
+        Assert.Equal({"底板"}, leaf.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray())
+        main.Close()
+    End Sub
+
+    ' frmMain.26.vb: 载入数据 at the start selects the first 单据 kind, whose items (DATA.MDB t_item)
+    ' must be there for its first child to be selected next, and fills the order list and the document lines.
+    <Fact>
+    Public Sub LoadingDataShowsTheDocumentTreeAndLists()
+        Dim main As frmMain = OpenMainWindow()
+        main.ButtonItem8.PerformClick()
+        Assert.Equal({"钢构件出库", "螺栓出库"}, main.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray())
+        Assert.Equal({"一号楼钢构件", "二号楼钢构件"}, Column(main.DataGridViewX1, 1))
+        Dim document As Form单据编辑 = ribbonpad.My.MyProject.Forms.Form单据编辑
+        Assert.Equal({"螺栓"}, Column(document.DataGridView1, 2))
+        document.Dispose()
         main.Close()
     End Sub
 
