@@ -1001,6 +1001,7 @@ Partial Class frmMain
         Me.ListViewEx2.Columns.Add("模型", 200)
         Me.ListViewEx2.Dock = System.Windows.Forms.DockStyle.Left
         Me.ListViewEx2.Groups.AddRange(New System.Windows.Forms.ListViewGroup() {New System.Windows.Forms.ListViewGroup("当前模型"), New System.Windows.Forms.ListViewGroup("模型库")})
+        Me.ListViewEx2.Items.AddRange(New System.Windows.Forms.ListViewItem() {New System.Windows.Forms.ListViewItem("M001", Me.ListViewEx2.Groups(1)), New System.Windows.Forms.ListViewItem("M002", Me.ListViewEx2.Groups(1)), New System.Windows.Forms.ListViewItem("M003", Me.ListViewEx2.Groups(1))})
         Me.ListViewEx2.Name = "ListViewEx2"
         Me.ListViewEx2.Size = New System.Drawing.Size(260, 400)
         Me.ListViewEx2.View = System.Windows.Forms.View.Details

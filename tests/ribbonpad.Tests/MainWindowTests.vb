@@ -44,6 +44,27 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
+    ' frmMain.vb: activating a model of the list (none selected: the prompt) copies its file to the
+    ' autosave folder, moves it to the first group and lists the library's models in the tree.
+    <Fact>
+    Public Sub ActivatingModelMakesItCurrent()
+        Dim main As frmMain = OpenMainWindow()
+        main.TabControl1.SelectedTab = main.TabItem5
+        Dim shown As List(Of String) = AnswerNextDialog(DialogResult.OK)
+        Raise(main.ListViewEx2, "OnItemActivate", EventArgs.Empty)
+        Assert.Contains("Model selection failed.", shown)
+        Dim autosave As String = IO.Path.Combine(Application.StartupPath, "Project-Files", "autosave")
+        If IO.Directory.Exists(autosave) Then IO.Directory.Delete(autosave, True)
+        main.ListViewEx2.Items(1).Selected = True
+        Raise(main.ListViewEx2, "OnItemActivate", EventArgs.Empty)
+        Assert.True(IO.File.Exists(IO.Path.Combine(autosave, "DWG.mox")))
+        Assert.Same(main.ListViewEx2.Groups(0), main.ListViewEx2.Items(1).Group)
+        Assert.Equal({"[M001]", "[M002]", "[M003]"}, main.TreeView1.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Name).ToArray())
+        Assert.Contains("Done", Alerts())
+        CloseAlerts()
+        main.Close()
+    End Sub
+
     ' frmMain.2.vb: selecting a branch of the code tree opens it.
     <Fact>
     Public Sub SelectingCodeBranchExpandsIt()
