@@ -588,7 +588,7 @@ Partial Class frmMain
         Me.NavigationPane2.NavigationBarHeight = 96
         Me.NavigationPane2.Size = New System.Drawing.Size(230, 600)
         Me.NavigationPane2.TitlePanel.Text = "导航"
-        Me.ButtonItem95.Checked = True
+        Me.ButtonItem94.Checked = True
         Me.NavigationPanePanel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.NavigationPanePanel1.Name = "NavigationPanePanel1"
         Me.NavigationPanePanel1.ParentItem = Me.ButtonItem94
@@ -1014,6 +1014,7 @@ Partial Class frmMain
         Me.ListViewEx2.Columns.Add("模型", 200)
         Me.ListViewEx2.Dock = System.Windows.Forms.DockStyle.Left
         Me.ListViewEx2.Groups.AddRange(New System.Windows.Forms.ListViewGroup() {New System.Windows.Forms.ListViewGroup("当前模型"), New System.Windows.Forms.ListViewGroup("模型库")})
+        Me.ListViewEx2.Items.AddRange(New System.Windows.Forms.ListViewItem() {New System.Windows.Forms.ListViewItem("M001", Me.ListViewEx2.Groups(1)), New System.Windows.Forms.ListViewItem("M002", Me.ListViewEx2.Groups(1)), New System.Windows.Forms.ListViewItem("M003", Me.ListViewEx2.Groups(1))})
         Me.ListViewEx2.Name = "ListViewEx2"
         Me.ListViewEx2.Size = New System.Drawing.Size(260, 400)
         Me.ListViewEx2.View = System.Windows.Forms.View.Details
