@@ -30,18 +30,18 @@ Partial Public Class Form1
                 Try
                     Dim tmp(2) As String
                     Dim ii As Integer
-                    ' This grid exchanges only column 1, so slots 0 and 2 of tmp stay unused.
-                    For ii = 1 To 1
+                    ' This grid's 序号 is column 3 and its key column 2, so columns 0 and 1 swap.
+                    For ii = 0 To 1
                         tmp(ii) = DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(ii).Value & ""
 
                     Next
-                    For ii = 1 To 1
+                    For ii = 0 To 1
                         ' On the last row, reading RowIndex + 1 throws before any cell is written,
                         ' and the empty Catch leaves the grid unchanged. With no current cell the
                         ' call ends the same way.
                         DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(ii).Value = DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex + 1).Cells(ii).Value
                     Next
-                    For ii = 1 To 1
+                    For ii = 0 To 1
                         ' The lower row receives strings from tmp, so a cell holding 5 comes back
                         ' as "5" and an empty cell as "".
                         DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex + 1).Cells(ii).Value = tmp(ii)
@@ -55,18 +55,18 @@ Partial Public Class Form1
 
             Case "定额前台显示顺序管理"
                 Try
-                    Dim tmp(2) As String
+                    Dim tmp(5) As String
                     Dim ii As Integer
-                    ' Column 0 is read but never written back, so it stays with its position while
-                    ' columns 1 and 2 swap. The same holds for every grid below.
-                    For ii = 0 To 2
+                    ' Column 0 is read but not written back and the key Id2 (column 6) not touched,
+                    ' so both stay with their position while columns 1 to 5 swap, as in every grid below.
+                    For ii = 0 To 5
                         tmp(ii) = DataGridViewX1.Rows(DataGridViewX1.CurrentCell.RowIndex).Cells(ii).Value & ""
 
                     Next
-                    For ii = 1 To 2
+                    For ii = 1 To 5
                         DataGridViewX1.Rows(DataGridViewX1.CurrentCell.RowIndex).Cells(ii).Value = DataGridViewX1.Rows(DataGridViewX1.CurrentCell.RowIndex + 1).Cells(ii).Value
                     Next
-                    For ii = 1 To 2
+                    For ii = 1 To 5
                         DataGridViewX1.Rows(DataGridViewX1.CurrentCell.RowIndex + 1).Cells(ii).Value = tmp(ii)
                     Next
                     DataGridViewX1.CurrentCell = DataGridViewX1.Rows(DataGridViewX1.CurrentCell.RowIndex + 1).Cells(DataGridViewX1.CurrentCell.ColumnIndex)
@@ -76,18 +76,18 @@ Partial Public Class Form1
 
             Case "定额偏好设置"
                 Try
-                    ' The 22 slots cover columns 0 to 21. A grid with fewer columns throws on the
+                    ' The 23 slots cover columns 0 to 22. A grid with fewer columns throws on the
                     ' first missing column, before any write, so nothing is swapped.
-                    Dim tmp2(21) As String
+                    Dim tmp2(22) As String
                     Dim ii As Integer
-                    For ii = 0 To 21
+                    For ii = 0 To 22
                         tmp2(ii) = DataGridViewX3.Rows(DataGridViewX3.CurrentCell.RowIndex).Cells(ii).Value & ""
 
                     Next
-                    For ii = 1 To 21
+                    For ii = 1 To 22
                         DataGridViewX3.Rows(DataGridViewX3.CurrentCell.RowIndex).Cells(ii).Value = DataGridViewX3.Rows(DataGridViewX3.CurrentCell.RowIndex + 1).Cells(ii).Value
                     Next
-                    For ii = 1 To 21
+                    For ii = 1 To 22
                         DataGridViewX3.Rows(DataGridViewX3.CurrentCell.RowIndex + 1).Cells(ii).Value = tmp2(ii)
                     Next
                     DataGridViewX3.CurrentCell = DataGridViewX3.Rows(DataGridViewX3.CurrentCell.RowIndex + 1).Cells(DataGridViewX3.CurrentCell.ColumnIndex)
@@ -96,16 +96,16 @@ Partial Public Class Form1
                 End Try
             Case "人工目录管理"
                 Try
-                    Dim tmp4(6) As String
+                    Dim tmp4(7) As String
                     Dim ii As Integer
-                    For ii = 0 To 6
+                    For ii = 0 To 7
                         tmp4(ii) = DataGridViewX4.Rows(DataGridViewX4.CurrentCell.RowIndex).Cells(ii).Value & ""
 
                     Next
-                    For ii = 1 To 6
+                    For ii = 1 To 7
                         DataGridViewX4.Rows(DataGridViewX4.CurrentCell.RowIndex).Cells(ii).Value = DataGridViewX4.Rows(DataGridViewX4.CurrentCell.RowIndex + 1).Cells(ii).Value
                     Next
-                    For ii = 1 To 6
+                    For ii = 1 To 7
                         DataGridViewX4.Rows(DataGridViewX4.CurrentCell.RowIndex + 1).Cells(ii).Value = tmp4(ii)
                     Next
                     DataGridViewX4.CurrentCell = DataGridViewX4.Rows(DataGridViewX4.CurrentCell.RowIndex + 1).Cells(DataGridViewX4.CurrentCell.ColumnIndex)
@@ -151,16 +151,16 @@ Partial Public Class Form1
                 End Try
             Case "机械目录管理"
                 Try
-                    Dim tmp7(6) As String
+                    Dim tmp7(8) As String
                     Dim ii As Integer
-                    For ii = 0 To 6
+                    For Each ii In {1, 2, 3, 4, 5, 6, 8}
                         tmp7(ii) = DataGridViewX7.Rows(DataGridViewX7.CurrentCell.RowIndex).Cells(ii).Value & ""
 
                     Next
-                    For ii = 1 To 6
+                    For Each ii In {1, 2, 3, 4, 5, 6, 8}
                         DataGridViewX7.Rows(DataGridViewX7.CurrentCell.RowIndex).Cells(ii).Value = DataGridViewX7.Rows(DataGridViewX7.CurrentCell.RowIndex + 1).Cells(ii).Value
                     Next
-                    For ii = 1 To 6
+                    For Each ii In {1, 2, 3, 4, 5, 6, 8}
                         DataGridViewX7.Rows(DataGridViewX7.CurrentCell.RowIndex + 1).Cells(ii).Value = tmp7(ii)
                     Next
                     DataGridViewX7.CurrentCell = DataGridViewX7.Rows(DataGridViewX7.CurrentCell.RowIndex + 1).Cells(DataGridViewX7.CurrentCell.ColumnIndex)

@@ -37,19 +37,22 @@ Public Class QuotaEditorTests
     End Sub
 
     <Fact>
-    Public Sub MoveDownAndUpCarryTheRowAndTheSelection()
+    Public Sub MoveUpAndBackDownCarryTheWholeRowAndTheSelectionInEachGrid()
         Dim editor As Form1 = OpenQuotaEditor()
-        ShowTab(editor, editor.TabItem4)
-        Dim grid = editor.DataGridViewX4
-        grid.CurrentCell = grid.Rows(0).Cells(1)
-        editor.ToolStripButton41.PerformClick()
-        Assert.Equal({"技工", "普工"}, {grid.Rows(0).Cells(1).Value, grid.Rows(1).Cells(1).Value})
-        Assert.Equal({"110", "85"}, {grid.Rows(0).Cells(4).Value, grid.Rows(1).Cells(4).Value})
-        Assert.Equal({"1", "2"}, {grid.Rows(0).Cells(0).Value, grid.Rows(1).Cells(0).Value})
-        Assert.Equal(1, grid.CurrentCell.RowIndex)
-        editor.ToolStripButton40.PerformClick()
-        Assert.Equal({"普工", "技工"}, {grid.Rows(0).Cells(1).Value, grid.Rows(1).Cells(1).Value})
-        Assert.Equal(0, grid.CurrentCell.RowIndex)
+        For Each page In {editor.TabItem1, editor.TabItem2, editor.TabItem3, editor.TabItem4, editor.TabItem5, editor.TabItem6, editor.TabItem7}
+            ShowTab(editor, page)
+            Dim grid As DataGridView = page.AttachedControl.Controls.OfType(Of DataGridView)().Single()
+            ' Each row's cells but its 序号 and its key, which stay with the position.
+            Dim rows = Function() grid.Rows.Cast(Of DataGridViewRow)().Select(Function(row) String.Join("|", row.Cells.Cast(Of DataGridViewCell)().Where(Function(cell) cell.OwningColumn.DataPropertyName <> "序号" AndAlso cell.OwningColumn.DataPropertyName <> "Id2").Select(Function(cell) cell.Value & ""))).ToArray()
+            Dim before As String() = rows()
+            grid.CurrentCell = grid.Rows(1).Cells(1)
+            editor.ToolStripButton40.PerformClick()
+            Assert.Equal({before(1), before(0)}, rows().Take(2))
+            Assert.Equal(0, grid.CurrentCell.RowIndex)
+            editor.ToolStripButton41.PerformClick()
+            Assert.Equal(before, rows())
+            Assert.Equal(1, grid.CurrentCell.RowIndex)
+        Next
         editor.Close()
     End Sub
 
