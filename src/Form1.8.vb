@@ -121,8 +121,10 @@ Partial Public Class Form1
     Private Sub FilterGridRows()
         Dim cm As CurrencyManager = CType(Me.BindingContext(DataGridViewX3.DataSource), CurrencyManager)
         ' Binding is suspended because a row at the currency manager's position cannot be hidden
-        ' while binding is active.
+        ' while binding is active. Mono keeps that rule while suspended, so the leaf's first row is
+        ' made current (the position) first.
         cm.SuspendBinding()
+        DataGridViewX3.CurrentCell = DataGridViewX3.Rows.Cast(Of DataGridViewRow)().First(Function(row) row.Cells(1).Value & "" = TreeView1.SelectedNode.Name).Cells(1)
         Dim kbRows2 As DataGridViewRow
         For Each kbRows2 In DataGridViewX3.Rows
             ' Column 1 holds the category node name, and column 19 holds the mark. Appending ""

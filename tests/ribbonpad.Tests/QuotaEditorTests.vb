@@ -163,9 +163,7 @@ Public Class QuotaEditorTests
         Assert.Equal({"11", "12"}, root.Nodes.Cast(Of TreeNode)().Select(Function(node) node.Text).ToArray())
         editor.TreeView1.SelectedNode = root.Nodes(1)
         Dim leaf As TreeNode = root.Nodes(1).Nodes.Cast(Of TreeNode)().Single()
-        ' Mono keeps the current row visible even while binding is suspended, so the current row is
-        ' the one that the leaf shows.
-        editor.DataGridViewX3.CurrentCell = editor.DataGridViewX3.Rows(3).Cells(1)
+        editor.DataGridViewX3.CurrentCell = editor.DataGridViewX3.Rows(0).Cells(1)
         editor.TreeView1.SelectedNode = leaf
         Assert.Equal({3}, editor.DataGridViewX3.Rows.Cast(Of DataGridViewRow)().Where(Function(row) row.Visible).Select(Function(row) row.Index).ToArray())
         editor.增加定额子目ToolStripMenuItem1.PerformClick()
