@@ -160,7 +160,7 @@ Partial Public Class Form3构件
         myfs = Nothing
         conn0.Close()
         conn0.Dispose()
-        PictureBox2.Image = Image.FromStream(New MemoryStream(mybt))
+        LoadTree1Picture()
     End Sub
 
     Private Sub DeleteSelectedNode(ByVal sender As Object, ByVal e As System.EventArgs) Handles 删除构件ToolStripMenuItem.Click, 删除节点ToolStripMenuItem.Click

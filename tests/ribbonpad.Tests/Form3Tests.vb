@@ -191,8 +191,9 @@ Public Class Form3Tests
     End Sub
 
     <Fact>
-    Public Sub Catalogue_ImportedPicture_IsStoredAndShown_ThenDeleted()
+    Public Sub Catalogue_ImportedPicture_IsStored_ThenDeleted()
         Dim f = OpenCatalogueOnBeam()
+        Dim leaf As Image = f.PictureBox2.Image
         Dim picture As String = Path.Combine(Path.GetTempPath(), "form3-picture.png")
         Using art As New Bitmap(32, 24)
             art.Save(picture, Imaging.ImageFormat.Png)
@@ -218,7 +219,10 @@ Public Class Form3Tests
         timer.Start()
         f.导入图形ToolStripMenuItem.PerformClick()
         timer.Stop()
-        Assert.Equal(New Size(32, 24), f.PictureBox2.Image.Size)
+        ' The import is stored in ribbonaccess.mdb; the box shows the leaf's picture again, read
+        ' anew from db.mdb jjcategory.
+        Assert.NotSame(leaf, f.PictureBox2.Image)
+        Assert.Equal(leaf.Size, f.PictureBox2.Image.Size)
         Assert.NotNull(Scalar("ribbonaccess.mdb", "select 节点图片 from 构件节点信息表 where ID=?", "2"))
 
         f.删除图片ToolStripMenuItem.PerformClick()
