@@ -173,7 +173,7 @@ Partial Public Class Form3
         myConnection.Dispose()
     End Sub
 
-    Private Sub LoadDescription(ByVal e As System.Object, ByVal u As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
+    Private Sub LoadDescription(ByVal e As System.Object, ByVal u As System.EventArgs) Handles ComboBox1.SelectionChangeCommitted
         Dim myConnection As New OleDbConnection("provider=Microsoft.Jet.OLEDB.4.0;data source=" & Application.StartupPath & "\db\db.mdb")
         myConnection.Open()
         Dim Sele As String

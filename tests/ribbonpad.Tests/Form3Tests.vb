@@ -40,8 +40,8 @@ Public Class Form3Tests
         Assert.Equal({"普工", "技工"}, f.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
         Assert.Equal("水泥/P.O42.5/袋装/50kg/t", f.TreeView2.Nodes(0).Nodes(0).Text)
 
-        ' One entry on each list, from its tree, with its quantity.
-        SelectChild(f.TabItem2, f.TreeView1, "普工") : f.DataGridViewX1.Rows(0).Cells(2).Value = "2"
+        ' The row's 普工 line with a new quantity, and one entry on each list from its tree.
+        f.DataGridViewX1.Rows(0).Cells(2).Value = "2"
         SelectChild(f.TabItem2, f.TreeView1, "技工") : f.DataGridViewX1.Rows(1).Cells(2).Value = "1"
         SelectChild(f.TabItem3, f.TreeView2, "水泥/P.O42.5/袋装/50kg/t") : f.DataGridViewX7.Rows(0).Cells(2).Value = "10"
         SelectChild(f.TabItem4, f.TreeView3, "圆钉/50mm/铁钉/1kg/kg") : f.DataGridViewX8.Rows(0).Cells(2).Value = "4"

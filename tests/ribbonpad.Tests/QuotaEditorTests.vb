@@ -185,15 +185,20 @@ Public Class QuotaEditorTests
     End Sub
 
     <Fact>
-    Public Sub DoubleClickOnAQuotaRowOpensForm3OnThatRow()
+    Public Sub DoubleClickOnAQuotaRowOpensForm3OnThatRowWithItsLabourAndMaterials()
         Dim editor As Form1 = OpenQuotaEditor()
         ShowTab(editor, editor.TabItem3)
         Dim grid = editor.DataGridViewX3
-        grid.CurrentCell = grid.Rows(1).Cells(3)
+        grid.CurrentCell = grid.Rows(2).Cells(3)
+        ribbonpad.My.MyProject.Forms.Form3 = Nothing
         Dim shown As List(Of String) = AnswerNextDialog(DialogResult.Cancel)
-        Raise(grid, "OnCellDoubleClick", New DataGridViewCellEventArgs(3, 1))
-        Assert.Contains("1-20", shown)
-        Assert.Contains("A1-20", shown)
+        Raise(grid, "OnCellDoubleClick", New DataGridViewCellEventArgs(3, 2))
+        Assert.Contains("3-1", shown)
+        Assert.Contains("A3-1", shown)
+        Dim lines As Form3 = ribbonpad.My.MyProject.Forms.Form3
+        Assert.Equal({"普工", "10.15"}, {Column(lines.DataGridViewX1, 1).Single(), Column(lines.DataGridViewX1, 2).Single()})
+        Assert.Equal({"标准砖", "5.236"}, {Column(lines.DataGridViewX7, 1).Single(), Column(lines.DataGridViewX7, 2).Single()})
+        Assert.Equal({"圆钉", "2.36"}, {Column(lines.DataGridViewX8, 1).Single(), Column(lines.DataGridViewX8, 2).Single()})
         editor.Close()
     End Sub
 End Class
