@@ -40,8 +40,8 @@ Public Class Form3Tests
         Assert.Equal({"普工", "技工"}, f.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
         Assert.Equal("水泥/P.O42.5/袋装/50kg/t", f.TreeView2.Nodes(0).Nodes(0).Text)
 
-        ' One entry on each list, from its tree, with its quantity.
-        SelectChild(f.TabItem2, f.TreeView1, "普工") : f.DataGridViewX1.Rows(0).Cells(2).Value = "2"
+        ' The row's 普工 line with a new quantity, and one entry on each list from its tree.
+        f.DataGridViewX1.Rows(0).Cells(2).Value = "2"
         SelectChild(f.TabItem2, f.TreeView1, "技工") : f.DataGridViewX1.Rows(1).Cells(2).Value = "1"
         SelectChild(f.TabItem3, f.TreeView2, "水泥/P.O42.5/袋装/50kg/t") : f.DataGridViewX7.Rows(0).Cells(2).Value = "10"
         SelectChild(f.TabItem4, f.TreeView3, "圆钉/50mm/铁钉/1kg/kg") : f.DataGridViewX8.Rows(0).Cells(2).Value = "4"
@@ -191,8 +191,9 @@ Public Class Form3Tests
     End Sub
 
     <Fact>
-    Public Sub Catalogue_ImportedPicture_IsStoredAndShown_ThenDeleted()
+    Public Sub Catalogue_ImportedPicture_IsStored_ThenDeleted()
         Dim f = OpenCatalogueOnBeam()
+        Dim leaf As Image = f.PictureBox2.Image
         Dim picture As String = Path.Combine(Path.GetTempPath(), "form3-picture.png")
         Using art As New Bitmap(32, 24)
             art.Save(picture, Imaging.ImageFormat.Png)
@@ -218,7 +219,10 @@ Public Class Form3Tests
         timer.Start()
         f.导入图形ToolStripMenuItem.PerformClick()
         timer.Stop()
-        Assert.Equal(New Size(32, 24), f.PictureBox2.Image.Size)
+        ' The import is stored in ribbonaccess.mdb; the box shows the leaf's picture again, read
+        ' anew from db.mdb jjcategory.
+        Assert.NotSame(leaf, f.PictureBox2.Image)
+        Assert.Equal(leaf.Size, f.PictureBox2.Image.Size)
         Assert.NotNull(Scalar("ribbonaccess.mdb", "select 节点图片 from 构件节点信息表 where ID=?", "2"))
 
         f.删除图片ToolStripMenuItem.PerformClick()

@@ -37,19 +37,22 @@ Public Class QuotaEditorTests
     End Sub
 
     <Fact>
-    Public Sub MoveDownAndUpCarryTheRowAndTheSelection()
+    Public Sub MoveUpAndBackDownCarryTheWholeRowAndTheSelectionInEachGrid()
         Dim editor As Form1 = OpenQuotaEditor()
-        ShowTab(editor, editor.TabItem4)
-        Dim grid = editor.DataGridViewX4
-        grid.CurrentCell = grid.Rows(0).Cells(1)
-        editor.ToolStripButton41.PerformClick()
-        Assert.Equal({"技工", "普工"}, {grid.Rows(0).Cells(1).Value, grid.Rows(1).Cells(1).Value})
-        Assert.Equal({"110", "85"}, {grid.Rows(0).Cells(4).Value, grid.Rows(1).Cells(4).Value})
-        Assert.Equal({"1", "2"}, {grid.Rows(0).Cells(0).Value, grid.Rows(1).Cells(0).Value})
-        Assert.Equal(1, grid.CurrentCell.RowIndex)
-        editor.ToolStripButton40.PerformClick()
-        Assert.Equal({"普工", "技工"}, {grid.Rows(0).Cells(1).Value, grid.Rows(1).Cells(1).Value})
-        Assert.Equal(0, grid.CurrentCell.RowIndex)
+        For Each page In {editor.TabItem1, editor.TabItem2, editor.TabItem3, editor.TabItem4, editor.TabItem5, editor.TabItem6, editor.TabItem7}
+            ShowTab(editor, page)
+            Dim grid As DataGridView = page.AttachedControl.Controls.OfType(Of DataGridView)().Single()
+            ' Each row's cells but its 序号 and its key, which stay with the position.
+            Dim rows = Function() grid.Rows.Cast(Of DataGridViewRow)().Select(Function(row) String.Join("|", row.Cells.Cast(Of DataGridViewCell)().Where(Function(cell) cell.OwningColumn.DataPropertyName <> "序号" AndAlso cell.OwningColumn.DataPropertyName <> "Id2").Select(Function(cell) cell.Value & ""))).ToArray()
+            Dim before As String() = rows()
+            grid.CurrentCell = grid.Rows(1).Cells(1)
+            editor.ToolStripButton40.PerformClick()
+            Assert.Equal({before(1), before(0)}, rows().Take(2))
+            Assert.Equal(0, grid.CurrentCell.RowIndex)
+            editor.ToolStripButton41.PerformClick()
+            Assert.Equal(before, rows())
+            Assert.Equal(1, grid.CurrentCell.RowIndex)
+        Next
         editor.Close()
     End Sub
 
@@ -171,9 +174,7 @@ Public Class QuotaEditorTests
         Assert.Equal({"11", "12"}, root.Nodes.Cast(Of TreeNode)().Select(Function(node) node.Text).ToArray())
         editor.TreeView1.SelectedNode = root.Nodes(1)
         Dim leaf As TreeNode = root.Nodes(1).Nodes.Cast(Of TreeNode)().Single()
-        ' Mono keeps the current row visible even while binding is suspended, so the current row is
-        ' the one that the leaf shows.
-        editor.DataGridViewX3.CurrentCell = editor.DataGridViewX3.Rows(3).Cells(1)
+        editor.DataGridViewX3.CurrentCell = editor.DataGridViewX3.Rows(0).Cells(1)
         editor.TreeView1.SelectedNode = leaf
         Assert.Equal({3}, editor.DataGridViewX3.Rows.Cast(Of DataGridViewRow)().Where(Function(row) row.Visible).Select(Function(row) row.Index).ToArray())
         editor.增加定额子目ToolStripMenuItem1.PerformClick()
@@ -195,15 +196,20 @@ Public Class QuotaEditorTests
     End Sub
 
     <Fact>
-    Public Sub DoubleClickOnAQuotaRowOpensForm3OnThatRow()
+    Public Sub DoubleClickOnAQuotaRowOpensForm3OnThatRowWithItsLabourAndMaterials()
         Dim editor As Form1 = OpenQuotaEditor()
         ShowTab(editor, editor.TabItem3)
         Dim grid = editor.DataGridViewX3
-        grid.CurrentCell = grid.Rows(1).Cells(3)
+        grid.CurrentCell = grid.Rows(2).Cells(3)
+        ribbonpad.My.MyProject.Forms.Form3 = Nothing
         Dim shown As List(Of String) = AnswerNextDialog(DialogResult.Cancel)
-        Raise(grid, "OnCellDoubleClick", New DataGridViewCellEventArgs(3, 1))
-        Assert.Contains("1-20", shown)
-        Assert.Contains("A1-20", shown)
+        Raise(grid, "OnCellDoubleClick", New DataGridViewCellEventArgs(3, 2))
+        Assert.Contains("3-1", shown)
+        Assert.Contains("A3-1", shown)
+        Dim lines As Form3 = ribbonpad.My.MyProject.Forms.Form3
+        Assert.Equal({"普工", "10.15"}, {Column(lines.DataGridViewX1, 1).Single(), Column(lines.DataGridViewX1, 2).Single()})
+        Assert.Equal({"标准砖", "5.236"}, {Column(lines.DataGridViewX7, 1).Single(), Column(lines.DataGridViewX7, 2).Single()})
+        Assert.Equal({"圆钉", "2.36"}, {Column(lines.DataGridViewX8, 1).Single(), Column(lines.DataGridViewX8, 2).Single()})
         editor.Close()
     End Sub
 End Class
