@@ -17,6 +17,8 @@ Namespace DevComponents.DotNetBar
         Friend Sub New()
             SetStyle(ControlStyles.ResizeRedraw Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.UserPaint Or
                      ControlStyles.AllPaintingInWmPaint, True)
+            ' As DotNetBar's tabs, a click on a caption leaves the focus where it is (on the focused editor).
+            SetStyle(ControlStyles.Selectable, False)
             Dock = DockStyle.Top
             AutoSize = True
         End Sub

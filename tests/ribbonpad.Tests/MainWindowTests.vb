@@ -297,16 +297,22 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.26.vb: the ribbon's 剪切, clicked, cuts the selection of the focused 备注 box (the
-    ' button takes no focus); the box's menu 粘贴 puts it back (Mono's paste adds a line end).
+    ' frmMain.26.vb: the ribbon's 剪切, clicked after its 编辑 tab, cuts the selection of the focused
+    ' 备注 box (neither tab nor button takes the focus); the box's menu 粘贴 puts it back (Mono's
+    ' paste adds a line end).
     <Fact>
     Public Sub RibbonCutActsOnTheFocusedBox()
         Dim main As frmMain = OpenMainWindow()
         main.TabControl1.SelectedTab = main.TabItem8
-        Member(Of DevComponents.DotNetBar.RibbonControl)(main, "ribbonControl1").SelectedRibbonTabItem = main.RibbonTabItem8
         main.RichTextBox7.Focus()
         main.RichTextBox7.Text = "M7.5 mortar"
         main.RichTextBox7.Select(4, 7)
+        Dim ribbon As DevComponents.DotNetBar.RibbonControl = Member(Of DevComponents.DotNetBar.RibbonControl)(main, "ribbonControl1")
+        Dim x As Integer = 5
+        Do Until ribbon.SelectedRibbonTabItem Is main.RibbonTabItem8
+            MouseClick(ribbon.GetChildAtPoint(New Point(5, 5)), New Point(x, 10))
+            x += 10
+        Loop
         Dim cut As Control = main.RibbonBar10.Controls.OfType(Of FlowLayoutPanel)().Single().Controls.Cast(Of Control)().Single(Function(c) c.Text = "剪切")
         MouseClick(cut, New Point(5, 5))
         Assert.Equal("M7.5", main.RichTextBox7.Text)
