@@ -618,16 +618,15 @@ Partial Class frmMain
         Me.TreeView1.ImageList = Me.ImageList2
         Me.TreeView1.Name = "TreeView1"
         '
-        'TreeView2: the franchise records; the third root holds the two totals that are filled on selection
+        'TreeView2: the franchise records and the two totals
         '
         Me.TreeView2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TreeView2.Name = "TreeView2"
         Me.TreeView2.Nodes.AddRange(New System.Windows.Forms.TreeNode() {
             New System.Windows.Forms.TreeNode("基本信息"),
             New System.Windows.Forms.TreeNode("奖惩"),
-            New System.Windows.Forms.TreeNode("结算", New System.Windows.Forms.TreeNode() {
-                New System.Windows.Forms.TreeNode("应收总金额本月"),
-                New System.Windows.Forms.TreeNode("实收总金额")}),
+            New System.Windows.Forms.TreeNode("应收总金额本月"),
+            New System.Windows.Forms.TreeNode("实收总金额"),
             New System.Windows.Forms.TreeNode("资产处置"),
             New System.Windows.Forms.TreeNode("人员调动")})
         '

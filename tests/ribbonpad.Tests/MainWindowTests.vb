@@ -25,7 +25,7 @@ Public Class MainWindowTests
         Assert.True(main.DataGridViewX2.Visible)
         Assert.True(main.DataGridViewX2.Columns.Count >= 19)
         Assert.Equal("规格", main.DataGridViewX2.Columns(18).HeaderText)
-        Assert.Equal(2, main.TreeView2.Nodes(2).Nodes.Count)
+        Assert.Equal({"应收总金额本月", "实收总金额"}, {main.TreeView2.Nodes(2).Text, main.TreeView2.Nodes(3).Text})
         Assert.Equal(3, main.TreeView3.Nodes(2).Nodes.Count)
         ' The report tree holds what the shortcuts select: 24, 8 and 14 reports at least.
         Assert.True(main.TreeView4.Nodes(0).Nodes.Count >= 24 AndAlso main.TreeView4.Nodes(1).Nodes.Count >= 8 AndAlso main.TreeView4.Nodes(2).Nodes.Count >= 14)
@@ -175,6 +175,25 @@ Public Class MainWindowTests
         main.ButtonItem96.Checked = True
         main.TreeView3.SelectedNode = main.TreeView3.Nodes(0)
         Assert.True(main.TreeView3.Nodes(0).IsExpanded)
+        main.Close()
+    End Sub
+
+    ' frmMain.33.vb: with 加盟商 filled, every node of the 人员 tree but the three hidden or
+    ' project-bound ones is taken by its handler; 资产处置 lists its records by month from 1.
+    <Fact>
+    Public Sub FranchiseTreeTakesEachNode()
+        Dim main As frmMain = OpenMainWindow()
+        Query("db2.mdb", "insert into 资产处置 values ('2026-02', 'ABC', '乙')")
+        Query("db2.mdb", "insert into 资产处置 values ('2026-01', 'ABC', '甲')")
+        main.ButtonItem95.Checked = True
+        main.TextBox1.Text = "ABC"
+        Dim nodes As New List(Of TreeNode)(main.TreeView2.Nodes.Cast(Of TreeNode)())
+        nodes.AddRange(nodes.SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)()).ToList())
+        For Each node As TreeNode In nodes.Where(Function(n) Not {"基本信息", "奖惩", "人员调动"}.Contains(n.Text) AndAlso n.Text <> "资产处置")
+            main.TreeView2.SelectedNode = node
+        Next
+        main.TreeView2.SelectedNode = main.TreeView2.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "资产处置")
+        Assert.Equal({"1 2026-01 甲", "2 2026-02 乙"}, main.DataGridViewX20.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value & " " & r.Cells(4).Value).ToArray())
         main.Close()
     End Sub
 
