@@ -179,7 +179,8 @@ Public Class MainWindowTests
     End Sub
 
     ' frmMain.33.vb: with 加盟商 filled, every node of the 人员 tree but the three hidden or
-    ' project-bound ones is taken by its handler; 资产处置 lists its records by month from 1.
+    ' project-bound ones is taken by its handler; 资产处置 lists its records by month from 1, and
+    ' the totals leave the list as it is.
     <Fact>
     Public Sub FranchiseTreeTakesEachNode()
         Dim main As frmMain = OpenMainWindow()
@@ -189,10 +190,9 @@ Public Class MainWindowTests
         main.TextBox1.Text = "ABC"
         Dim nodes As New List(Of TreeNode)(main.TreeView2.Nodes.Cast(Of TreeNode)())
         nodes.AddRange(nodes.SelectMany(Function(n) n.Nodes.Cast(Of TreeNode)()).ToList())
-        For Each node As TreeNode In nodes.Where(Function(n) Not {"基本信息", "奖惩", "人员调动"}.Contains(n.Text) AndAlso n.Text <> "资产处置")
+        For Each node As TreeNode In nodes.Where(Function(n) Not {"基本信息", "奖惩", "人员调动"}.Contains(n.Text))
             main.TreeView2.SelectedNode = node
         Next
-        main.TreeView2.SelectedNode = main.TreeView2.Nodes.Cast(Of TreeNode)().First(Function(n) n.Text = "资产处置")
         Assert.Equal({"1 2026-01 甲", "2 2026-02 乙"}, main.DataGridViewX20.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(1).Value & " " & r.Cells(2).Value & " " & r.Cells(4).Value).ToArray())
         main.Close()
     End Sub
