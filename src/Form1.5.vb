@@ -19,7 +19,7 @@ Partial Public Class Form1
             Dim tabid As String = TabControl1.SelectedTab.Text
 
             If tabid = ProtectionHost.StringTable.GetString(461264) Then
-                ' Any exception while building or inserting the row is dropped here, so the
+                ' Any exception while building or inserting the row is shown here, so the
                 ' renumbering below still runs. One cause is a grid with no current cell,
                 ' where CurrentCell.RowIndex throws.
                 Try
@@ -39,6 +39,7 @@ Partial Public Class Form1
                         CInt(CallByName(CallByName(SourceX2, ProtectionHost.StringTable.GetString(461324), CallType.Get), ProtectionHost.StringTable.GetString(461336), CallType.Get, _
                             CallByName(SourceX2, ProtectionHost.StringTable.GetString(461354), CallType.Get, DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(2).Value)) + 1))
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
 
                 End Try
                 ' Rows.Count includes the grid's uncommitted new-row line when adding rows is
@@ -62,6 +63,7 @@ Partial Public Class Form1
                         CInt(CallByName(CallByName(SourceX1, ProtectionHost.StringTable.GetString(461436), CallType.Get), ProtectionHost.StringTable.GetString(461448), CallType.Get, _
                             CallByName(SourceX1, ProtectionHost.StringTable.GetString(461466), CallType.Get, DataGridViewX1.Rows(DataGridViewX1.CurrentCell.RowIndex).Cells(6).Value)) + 1))
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
 
                 End Try
 
@@ -82,6 +84,7 @@ Partial Public Class Form1
                         CInt(CallByName(CallByName(DataSource, ProtectionHost.StringTable.GetString(461548), CallType.Get), ProtectionHost.StringTable.GetString(461560), CallType.Get, _
                             CallByName(DataSource, ProtectionHost.StringTable.GetString(461578), CallType.Get, DataGridViewX3.Rows(DataGridViewX3.CurrentCell.RowIndex).Cells(23).Value)) + 1))
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
 
                 End Try
                 Dim xiaobhh As Integer = DataGridViewX3.Rows.Count
@@ -102,6 +105,7 @@ Partial Public Class Form1
                         CInt(CallByName(CallByName(biaorg, ProtectionHost.StringTable.GetString(461658), CallType.Get), ProtectionHost.StringTable.GetString(461670), CallType.Get, _
                             CallByName(biaorg, ProtectionHost.StringTable.GetString(461688), CallType.Get, DataGridViewX4.Rows(DataGridViewX4.CurrentCell.RowIndex).Cells(8).Value)) + 1))
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
 
                 End Try
 
@@ -122,6 +126,7 @@ Partial Public Class Form1
                         CInt(CallByName(CallByName(SourceX5, ProtectionHost.StringTable.GetString(461768), CallType.Get), ProtectionHost.StringTable.GetString(461780), CallType.Get, _
                             CallByName(SourceX5, ProtectionHost.StringTable.GetString(461798), CallType.Get, DataGridViewX5.Rows(DataGridViewX5.CurrentCell.RowIndex).Cells(14).Value)) + 1))
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
 
                 End Try
 
@@ -142,6 +147,7 @@ Partial Public Class Form1
                         CInt(CallByName(CallByName(SourceX6, ProtectionHost.StringTable.GetString(461878), CallType.Get), ProtectionHost.StringTable.GetString(461890), CallType.Get, _
                             CallByName(SourceX6, ProtectionHost.StringTable.GetString(461908), CallType.Get, DataGridViewX6.Rows(DataGridViewX6.CurrentCell.RowIndex).Cells(14).Value)) + 1))
                 Catch ex As Exception
+                    MessageBox.Show(ex.Message)
 
                 End Try
 
