@@ -49,7 +49,7 @@ Partial Public Class Form1
                 ' This branch runs only when no whole row is selected.
                 For Each xz In Me.DataGridViewX2.SelectedCells
 
-                    Me.DataGridViewX2.Rows.RemoveAt(xz.RowIndex)
+                    If (xz.RowIndex >= 0) Then Me.DataGridViewX2.Rows.RemoveAt(xz.RowIndex)
 
                 Next
             End If
@@ -71,7 +71,7 @@ Partial Public Class Form1
 
                 For Each xz In Me.DataGridViewX1.SelectedCells
 
-                    Me.DataGridViewX1.Rows.RemoveAt(xz.RowIndex)
+                    If (xz.RowIndex >= 0) Then Me.DataGridViewX1.Rows.RemoveAt(xz.RowIndex)
                 Next
 
             End If
@@ -96,7 +96,7 @@ Partial Public Class Form1
                 For Each xz In Me.DataGridViewX3.SelectedCells
 
 
-                    Me.DataGridViewX3.Rows.RemoveAt(xz.RowIndex)
+                    If (xz.RowIndex >= 0) Then Me.DataGridViewX3.Rows.RemoveAt(xz.RowIndex)
 
                 Next
 
@@ -118,7 +118,7 @@ Partial Public Class Form1
 
                 For Each xz In Me.DataGridViewX4.SelectedCells
 
-                    Me.DataGridViewX4.Rows.RemoveAt(xz.RowIndex)
+                    If (xz.RowIndex >= 0) Then Me.DataGridViewX4.Rows.RemoveAt(xz.RowIndex)
 
                 Next
 
@@ -140,7 +140,7 @@ Partial Public Class Form1
             Else
                 For Each xz In Me.DataGridViewX5.SelectedCells
 
-                    Me.DataGridViewX5.Rows.RemoveAt(xz.RowIndex)
+                    If (xz.RowIndex >= 0) Then Me.DataGridViewX5.Rows.RemoveAt(xz.RowIndex)
 
                 Next
 
@@ -162,7 +162,7 @@ Partial Public Class Form1
 
                 For Each xz In Me.DataGridViewX6.SelectedCells
 
-                    Me.DataGridViewX6.Rows.RemoveAt(xz.RowIndex)
+                    If (xz.RowIndex >= 0) Then Me.DataGridViewX6.Rows.RemoveAt(xz.RowIndex)
 
                 Next
 
@@ -184,7 +184,7 @@ Partial Public Class Form1
 
                 For Each xz In Me.DataGridViewX7.SelectedCells
 
-                    Me.DataGridViewX7.Rows.RemoveAt(xz.RowIndex)
+                    If (xz.RowIndex >= 0) Then Me.DataGridViewX7.Rows.RemoveAt(xz.RowIndex)
 
                 Next
 
