@@ -49,6 +49,7 @@ Partial Public Class Form1
         ' If the first 9 characters of the name do not convert to an Integer, On Error Resume Next
         ' leaves the id at 0 and the loop is skipped.
         IDT_CATALOG_HIER_DETAIL = Strings.Left(TreeView1.SelectedNode.Name, 9)
+        On Error GoTo 0
         ' This strips trailing pairs of zeros, for example 12030000 becomes 1203 and 120300
         ' becomes 1203, while 1000 only becomes 10.
         While IDT_CATALOG_HIER_DETAIL <> 0 AndAlso IDT_CATALOG_HIER_DETAIL / 100 = Fix(IDT_CATALOG_HIER_DETAIL / 100)
@@ -85,8 +86,9 @@ Partial Public Class Form1
             End While
 
             ' A node with no subcategories gets its product categories instead; the node name goes
-            ' into the query unquoted, so it is compared as a number.
-            If TreeView1.SelectedNode.Nodes.Count = 0 Then
+            ' into the query unquoted, so it is compared as a number, and a product category (not a
+            ' number) has none.
+            If TreeView1.SelectedNode.Nodes.Count = 0 AndAlso IsNumeric(TreeView1.SelectedNode.Name) Then
                 Dim conG As New OleDb.OleDbConnection("PROVIDER=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\ProductCatalog.mdb")
                 Dim QueryG As String = "select * from CATSUB_CATHIER WHERE IDT_CATALOG_HIER_DETAIL = " & TreeView1.SelectedNode.Name & ""
 
@@ -97,9 +99,7 @@ Partial Public Class Form1
                 Dim drG As OleDb.OleDbDataReader
                 drG = cmdG.ExecuteReader()
 
-                ' A query that fails leaves drG as Nothing under On Error Resume Next; reading it would
-                ' then resume into the loop without end.
-                While drG IsNot Nothing AndAlso drG.Read()
+                While drG.Read()
                     ' Every category child gets the same key, so a key lookup returns only the
                     ' first of them.
                     TreeView1.SelectedNode.Nodes.Add("ΒΑΣΙΚΑΡΧ", drG("CATEGORY_DESCRIPTION"))
