@@ -2196,7 +2196,7 @@ Partial Public Class Form1
         ' Sizes in this method are scaled by the ratio of the running font to a 6×12 reference
         ' font. On a larger font or higher DPI, every position and size grows by the same ratio.
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(1006, 443)
+        Me.ClientSize = New System.Drawing.Size(1006, 449)
         ' ToolStrip3 docks to the top by default. TabControl1 is anchored on all four sides from y
         ' = 38, so it resizes with the form while staying below the toolbar.
         Me.Controls.Add(Me.ToolStrip3)
@@ -2206,7 +2206,7 @@ Partial Public Class Form1
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Form1"
         ' The form opens maximized. The centred start position only applies when the window is
-        ' restored to its 1006×443 client size.
+        ' restored to its 1006×449 client size.
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
         ' ResumeLayout(False) re-enables layout without running it for each control. The two
         ' PerformLayout calls at the end then lay out the toolbar and the form once, with all
