@@ -113,21 +113,24 @@ Partial Public Class Form3
         mycommand1.Parameters.AddWithValue("MC", selectes)
         myConnection.Open()
         Dim myReader1 As OleDbDataReader = mycommand1.ExecuteReader()
-        items1 = New String(4) {}
-        ' The node text is both the lookup key and the source of five columns, so it needs at
-        ' least four slashes. "a/b/c/d/e" fills items1(0) to items1(4), and fewer parts throw
-        ' IndexOutOfRangeException. This replaces the New String(4) array above.
-        items1 = TreeView2.SelectedNode.Text.Split("/"c)
-        While myReader1.Read()
-            ' Values are added by position, so their order must match the grid's column order. The
-            ' first value numbers the row as the current count plus one, e.g. 4 when 3 rows exist.
-            ' Existing numbers are never renumbered after removals.
-            DataGridViewX7.Rows.Add(DataGridViewX7.Rows.Count + 1, items1(0), "", myReader1("FL"), items1(1), items1(2), items1(3), items1(4), myReader1("DLX"), myReader1("DLY"), myReader1("MD"), myReader1("WD"), myReader1("PS"))
-        End While
-        myReader1.Close()
-        myReader1.Dispose()
-        myConnection.Close()
-        myConnection.Dispose()
+        Try
+            items1 = New String(4) {}
+            ' The node text is both the lookup key and the source of five columns, so it needs at
+            ' least four slashes. "a/b/c/d/e" fills items1(0) to items1(4), and fewer parts throw
+            ' IndexOutOfRangeException. This replaces the New String(4) array above.
+            items1 = TreeView2.SelectedNode.Text.Split("/"c)
+            While myReader1.Read()
+                ' Values are added by position, so their order must match the grid's column order. The
+                ' first value numbers the row as the current count plus one, e.g. 4 when 3 rows exist.
+                ' Existing numbers are never renumbered after removals.
+                DataGridViewX7.Rows.Add(DataGridViewX7.Rows.Count + 1, items1(0), "", myReader1("FL"), items1(1), items1(2), items1(3), items1(4), myReader1("DLX"), myReader1("DLY"), myReader1("MD"), myReader1("WD"), myReader1("PS"))
+            End While
+        Finally
+            myReader1.Close()
+            myReader1.Dispose()
+            myConnection.Close()
+            myConnection.Dispose()
+        End Try
     End Sub
 
     Private Sub LoadTreeThreeRows(ByVal e As Object, ByVal u As System.Windows.Forms.TreeViewEventArgs) Handles TreeView3.AfterSelect
@@ -142,16 +145,19 @@ Partial Public Class Form3
         mycommand1.Parameters.AddWithValue("MC", selectes)
         myConnection.Open()
         Dim myReader1 As OleDbDataReader = mycommand1.ExecuteReader()
-        items1 = New String(4) {}
-        ' The same five-part rule applies as for the tb_dl lookup.
-        items1 = TreeView3.SelectedNode.Text.Split("/"c)
-        While myReader1.Read()
-            DataGridViewX8.Rows.Add(DataGridViewX8.Rows.Count + 1, items1(0), "", myReader1("FL"), items1(1), items1(2), items1(3), items1(4), myReader1("DLX"), myReader1("DLY"), myReader1("MD"), myReader1("WD"), myReader1("PS"))
-        End While
-        myReader1.Close()
-        myReader1.Dispose()
-        myConnection.Close()
-        myConnection.Dispose()
+        Try
+            items1 = New String(4) {}
+            ' The same five-part rule applies as for the tb_dl lookup.
+            items1 = TreeView3.SelectedNode.Text.Split("/"c)
+            While myReader1.Read()
+                DataGridViewX8.Rows.Add(DataGridViewX8.Rows.Count + 1, items1(0), "", myReader1("FL"), items1(1), items1(2), items1(3), items1(4), myReader1("DLX"), myReader1("DLY"), myReader1("MD"), myReader1("WD"), myReader1("PS"))
+            End While
+        Finally
+            myReader1.Close()
+            myReader1.Dispose()
+            myConnection.Close()
+            myConnection.Dispose()
+        End Try
     End Sub
 
     Private Sub LoadTreeFourRows(ByVal e As Object, ByVal u As System.Windows.Forms.TreeViewEventArgs) Handles TreeView4.AfterSelect
@@ -182,15 +188,18 @@ Partial Public Class Form3
         mycommand = New OleDbCommand(Sele, myConnection)
         mycommand.Parameters.AddWithValue("zmc", Me.ComboBox1.Text)
         Dim myreader As OleDbDataReader = mycommand.ExecuteReader
-        ' Each matching row overwrites TextBox2, so the last one wins. With no match, the text box
-        ' keeps its previous value. A DBNull dyzz makes CStr throw.
-        While myreader.Read
-            TextBox2.Text = CStr(myreader("dyzz"))
-        End While
-        myreader.Close()
-        mycommand.Dispose()
-        myConnection.Close()
-        myConnection.Dispose()
+        Try
+            ' Each matching row overwrites TextBox2, so the last one wins. With no match, the text box
+            ' keeps its previous value. A DBNull dyzz makes CStr throw.
+            While myreader.Read
+                TextBox2.Text = CStr(myreader("dyzz"))
+            End While
+        Finally
+            myreader.Close()
+            mycommand.Dispose()
+            myConnection.Close()
+            myConnection.Dispose()
+        End Try
     End Sub
 
     Private Sub HandleGridCellEventOne(ByVal e As System.Object, ByVal u As System.Windows.Forms.DataGridViewCellEventArgs)
