@@ -59,11 +59,12 @@ Partial Public Class Form3构件
         Next
 
 
-        Dim sq As String = "update 构件节点信息表 set ID=?,name=?,ID1=?"
+        Dim sq As String = "update 构件节点信息表 set ID=?,name=?,ID1=? where ID=?"
         Dim cmd As New OleDbCommand(sq, conn)
         cmd.Parameters.AddWithValue("ID", TextBox1.Text)
         cmd.Parameters.AddWithValue("name", TextBox3.Text)
         cmd.Parameters.AddWithValue("ID1", TextBox2.Text)
+        cmd.Parameters.AddWithValue("原ID", TextBox2.Text)
         cmd.ExecuteNonQuery()
         cmd.Dispose()
 
@@ -95,7 +96,9 @@ Partial Public Class Form3构件
     End Sub
 
     Private Sub BeginRenameNode(ByVal sender As Object, ByVal e As System.EventArgs) Handles 编辑构件ToolStripMenuItem.Click, 编辑节点ToolStripMenuItem.Click
-        TreeView1.SelectedNode.BeginEdit()
+        If TreeView1.SelectedNode IsNot Nothing Then
+            TreeView1.SelectedNode.BeginEdit()
+        End If
     End Sub
 
     Private Sub ClearPicture(ByVal sender As Object, ByVal e As System.EventArgs) Handles 删除图片ToolStripMenuItem.Click, ToolStripMenuItem10.Click
@@ -130,6 +133,15 @@ Partial Public Class Form3构件
     ''' </summary>
     Private Sub SaveImageToDatabase(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles OpenFileDialog1.FileOk
         tupian_lujing = OpenFileDialog1.FileName
+        ' The file is opened read-only before the old picture is cleared, so a file that cannot
+        ' be opened leaves the stored picture as it was.
+        Dim myfs As FileStream = Nothing
+        Try
+            myfs = New FileStream(tupian_lujing, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+        Catch ex As Exception
+            e.Cancel = True
+            Exit Sub
+        End Try
         Dim conn0 As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\ribbonaccess.mdb")
         conn0.Open()
 
@@ -141,10 +153,7 @@ Partial Public Class Form3构件
 
         Dim myconn As New OleDbConnection
         Dim mycmd As New OleDbCommand
-        ' The file is opened with ReadWrite access, so a read-only or locked image file throws
-        ' here. The old picture was already set to null above.
-        Dim myfs As New FileStream(tupian_lujing, FileMode.Open, FileAccess.ReadWrite)
-        Dim mybt(myfs.Length) As Byte
+        Dim mybt(myfs.Length - 1) As Byte
         myfs.Read(mybt, 0, myfs.Length)
         mycmd.Connection = conn0
         mycmd.CommandText = "update 构件节点信息表 set 节点图片=? where ID=?"
@@ -164,9 +173,10 @@ Partial Public Class Form3构件
     End Sub
 
     Private Sub DeleteSelectedNode(ByVal sender As Object, ByVal e As System.EventArgs) Handles 删除构件ToolStripMenuItem.Click, 删除节点ToolStripMenuItem.Click
+        If TabControl1.SelectedTab IsNot TabPage1 OrElse TreeView1.SelectedNode Is Nothing Then Exit Sub
         Dim result As DevComponents.DotNetBar.eTaskDialogResult = DevComponents.DotNetBar.TaskDialog.Show("确认删除吗？", DevComponents.DotNetBar.eTaskDialogIcon.Stop, "提示", "提示内容", DevComponents.DotNetBar.eTaskDialogButton.YesNo, DevComponents.DotNetBar.eTaskDialogBackgroundColor.Red)
-        ' Only an explicit No aborts. Any other dialog result goes on to delete.
-        If result = DevComponents.DotNetBar.eTaskDialogResult.No Then
+        ' Only an explicit Yes goes on to delete. Any other dialog result aborts.
+        If result <> DevComponents.DotNetBar.eTaskDialogResult.Yes Then
             Exit Sub
         End If
         Dim conn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\ribbonaccess.mdb")
@@ -225,7 +235,7 @@ Partial Public Class Form3构件
         ' The insert position is the current row index minus the number of fully selected rows.
         ' With the current cell in row 4 and one row selected, the row goes in at index 3. With no
         ' whole rows selected, it goes at the current row.
-        DataGridViewX3.Rows.InsertCopies(0, DataGridViewX3.CurrentCell.RowIndex - DataGridViewX3.SelectedRows.Count, 1)
+        DataGridViewX3.Rows.InsertCopies(0, Math.Max(0, DataGridViewX3.CurrentCell.RowIndex - DataGridViewX3.SelectedRows.Count), 1)
     End Sub
 
     Private Sub MoveItemUp(ByVal sender As Object, ByVal e As System.EventArgs) Handles 上移一行ToolStripMenuItem.Click, ToolStripMenuItem14.Click
@@ -351,10 +361,12 @@ Partial Public Class Form3构件
 
     Private Sub CaptureFirstKey(ByVal sender As Object, ByVal e As System.EventArgs) Handles 原目录ID导出ToolStripMenuItem.Click, ToolStripMenuItem5.Click
         ' Takes the node's key (Name), not its label.
+        If TreeView1.SelectedNode Is Nothing Then Exit Sub
         TextBox4.Text = TreeView1.SelectedNode.Name
     End Sub
 
     Private Sub CaptureSecondKey(ByVal sender As Object, ByVal e As System.EventArgs) Handles 新目录ID导入ToolStripMenuItem.Click, ToolStripMenuItem6.Click
+        If TreeView1.SelectedNode Is Nothing Then Exit Sub
         TextBox5.Text = TreeView1.SelectedNode.Name
     End Sub
 
