@@ -19,27 +19,30 @@ Partial Public Class Form3构件
         myOleDbCommand.Parameters.Add("?", OleDbType.Integer).Value = CInt(TreeView1.SelectedNode.Name)
         myOleDbConnection.Open()
         myOleDbDataReader = myOleDbCommand.ExecuteReader()
-        x = 0
-        While myOleDbDataReader.Read
-            ' Column 0 becomes the node key (the ID) and column 2 becomes its text, so reordering
-            ' the jjcategory columns changes both. Loaded nodes use image indices 5 and 6.
-            TreeView1.SelectedNode.Nodes.Add(myOleDbDataReader(0), myOleDbDataReader(2), 5, 6)
-            x += 1
-        End While
-        ' No child rows means the node is a leaf, so its picture and both grids are loaded
-        ' instead. A leaf is queried again each time it is selected.
-        If x = 0 Then
-            LoadTree1Picture()
-            LoadGrid1FromTree1()
-            LoadGrid3FromTree1()
-        Else
-        End If
-        myOleDbDataReader.Close()
+        Try
+            x = 0
+            While myOleDbDataReader.Read
+                ' Column 0 becomes the node key (the ID) and column 2 becomes its text, so reordering
+                ' the jjcategory columns changes both. Loaded nodes use image indices 5 and 6.
+                TreeView1.SelectedNode.Nodes.Add(myOleDbDataReader(0), myOleDbDataReader(2), 5, 6)
+                x += 1
+            End While
+            ' No child rows means the node is a leaf, so its picture and both grids are loaded
+            ' instead. A leaf is queried again each time it is selected.
+            If x = 0 Then
+                LoadTree1Picture()
+                LoadGrid1FromTree1()
+                LoadGrid3FromTree1()
+            Else
+            End If
+        Finally
+            myOleDbDataReader.Close()
 
-        myOleDbCommand.Dispose()
-        TreeView1.SelectedNode.Expand()
-        myOleDbConnection.Close()
-        myOleDbConnection.Dispose()
+            myOleDbCommand.Dispose()
+            TreeView1.SelectedNode.Expand()
+            myOleDbConnection.Close()
+            myOleDbConnection.Dispose()
+        End Try
 
     End Sub
 
@@ -57,22 +60,25 @@ Partial Public Class Form3构件
         myOleDbConnection.Open()
         myOleDbDataReader = myOleDbCommand.ExecuteReader()
         Dim x As Integer '循环用的
-        x = 0
-        While myOleDbDataReader.Read
-            TreeView2.SelectedNode.Nodes.Add(myOleDbDataReader(0), myOleDbDataReader(2), 5, 6)
-            x += 1
-        End While
-        If x = 0 Then
-            LoadTree2Picture()
-            LoadGrid1FromTree2()
-            LoadGrid3FromTree2()
-        Else
-        End If
-        myOleDbDataReader.Close()
-        myOleDbCommand.Dispose()
-        TreeView2.SelectedNode.Expand()
-        myOleDbConnection.Close()
-        myOleDbConnection.Dispose()
+        Try
+            x = 0
+            While myOleDbDataReader.Read
+                TreeView2.SelectedNode.Nodes.Add(myOleDbDataReader(0), myOleDbDataReader(2), 5, 6)
+                x += 1
+            End While
+            If x = 0 Then
+                LoadTree2Picture()
+                LoadGrid1FromTree2()
+                LoadGrid3FromTree2()
+            Else
+            End If
+        Finally
+            myOleDbDataReader.Close()
+            myOleDbCommand.Dispose()
+            TreeView2.SelectedNode.Expand()
+            myOleDbConnection.Close()
+            myOleDbConnection.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
@@ -91,18 +97,21 @@ Partial Public Class Form3构件
         '从数据库中读出数据并把他显示到PictureBox2
         myOleDbConnection.Open()
         myOleDbDataReader = myOleDbCommand_jjcategory.ExecuteReader()
-        While myOleDbDataReader.Read()
-            Dim bytes As Byte() = myOleDbDataReader(0)
-            ' The stream stays open because Image.FromStream needs it for the lifetime of the
-            ' image. If several rows come back, the last one is shown.
-            Dim ms As New MemoryStream(bytes)
-            PictureBox2.Image = Image.FromStream(ms)
-        End While
-        myOleDbDataReader.Close()
-        myOleDbCommand_jjcategory.Dispose()
-        TreeView1.SelectedNode.Expand()
-        myOleDbConnection.Close()
-        myOleDbConnection.Dispose()
+        Try
+            While myOleDbDataReader.Read()
+                Dim bytes As Byte() = myOleDbDataReader(0)
+                ' The stream stays open because Image.FromStream needs it for the lifetime of the
+                ' image. If several rows come back, the last one is shown.
+                Dim ms As New MemoryStream(bytes)
+                PictureBox2.Image = Image.FromStream(ms)
+            End While
+        Finally
+            myOleDbDataReader.Close()
+            myOleDbCommand_jjcategory.Dispose()
+            TreeView1.SelectedNode.Expand()
+            myOleDbConnection.Close()
+            myOleDbConnection.Dispose()
+        End Try
     End Sub
 
     Private Sub LoadTree2Picture()
@@ -116,16 +125,19 @@ Partial Public Class Form3构件
         '从数据库中读出数据并把他显示到PictureBox2
         myOleDbConnection.Open()
         myOleDbDataReader = myOleDbCommand_jjcategory.ExecuteReader()
-        While myOleDbDataReader.Read()
-            Dim bytes As Byte() = myOleDbDataReader(0)
-            Dim ms As New MemoryStream(bytes)
-            PictureBox2.Image = Image.FromStream(ms)
-        End While
-        myOleDbDataReader.Close()
-        myOleDbCommand_jjcategory.Dispose()
-        TreeView2.SelectedNode.Expand()
-        myOleDbConnection.Close()
-        myOleDbConnection.Dispose()
+        Try
+            While myOleDbDataReader.Read()
+                Dim bytes As Byte() = myOleDbDataReader(0)
+                Dim ms As New MemoryStream(bytes)
+                PictureBox2.Image = Image.FromStream(ms)
+            End While
+        Finally
+            myOleDbDataReader.Close()
+            myOleDbCommand_jjcategory.Dispose()
+            TreeView2.SelectedNode.Expand()
+            myOleDbConnection.Close()
+            myOleDbConnection.Dispose()
+        End Try
     End Sub
 
 
@@ -445,11 +457,12 @@ Partial Public Class Form3构件
     End Sub
 
     ''' <summary>
-    ''' Inserts a child named 新节点 under the selected TreeView1 node, always in the
-    ''' application-folder database whichever tab is showing. It then reads the new ID back to key
-    ''' the tree node.
+    ''' Inserts a child named 新节点 under the selected TreeView1 node, in the application-folder
+    ''' database; with TreeView1's tab not showing or no node selected, it does nothing. It then
+    ''' reads the new ID back to key the tree node.
     ''' </summary>
     Private Sub 新建节点(ByVal sender As Object, ByVal e As System.EventArgs) Handles 新建构件ToolStripMenuItem.Click, 新建节点ToolStripMenuItem.Click
+        If TabControl1.SelectedTab IsNot TabPage1 OrElse TreeView1.SelectedNode Is Nothing Then Exit Sub
         Dim myOleDbConnection As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;data source=" & Application.StartupPath & "\db.mdb")
         Dim strNode As String '要增加的节点名称
         Dim strDatabase As String
@@ -465,9 +478,9 @@ Partial Public Class Form3构件
         oCmd.Dispose()
         Dim myOleDbCommand As OleDbCommand
         strNode = ""
-        ' The ID is found by name and parent. With several unrenamed 新节点 siblings, the loop keeps
-        ' whichever matching row comes last.
-        strDatabase = "select ID from jjcategory WHERE Name='新节点' and parentid = ?"
+        ' The ID is found by name and parent. With several unrenamed 新节点 siblings, rows come in ID
+        ' order and the loop keeps the last, newest one.
+        strDatabase = "select ID from jjcategory WHERE Name='新节点' and parentid = ? order by ID"
         myOleDbCommand = New OleDbCommand(strDatabase, myOleDbConnection)
         myOleDbCommand.Parameters.Add("?", OleDbType.Integer).Value = CInt(TreeView1.SelectedNode.Name)
         myOleDbDataReader = myOleDbCommand.ExecuteReader()
