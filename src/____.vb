@@ -86,38 +86,43 @@ Partial Public Class Form3构件
             Dim reader1, reader2 As OleDbDataReader
             Dim sql1 As String = ProtectionHost.StringTable.GetString(480816)
             command1 = New OleDbCommand(sql1, connection1)
-            connection1.Open()
-            reader1 = command1.ExecuteReader()
-            count1 = 0
-            While reader1.Read()
-                ' Column 0 becomes the node key and column 1 its text; a DBNull in either makes
-                ' CStr throw, which aborts the load before the editing lock below runs. Image
-                ' indexes 1 and 2 (normal and selected) require ImageList2 to hold at least three
-                ' images.
-                TreeView1.Nodes.Add(CStr(reader1(0)), CStr(reader1(1)), 1, 2)
-                count1 += 1
-            End While
-            ' The reader is closed before its command and connection are released.
-            reader1.Close()
-            command1.Dispose()
-            connection1.Close()
-            connection1.Dispose()
+            Try
+                connection1.Open()
+                reader1 = command1.ExecuteReader()
+                count1 = 0
+                While reader1.Read()
+                    ' Column 0 becomes the node key and column 1 its text; a DBNull in either
+                    ' becomes an empty string. Image indexes 1 and 2 (normal and selected) require
+                    ' ImageList2 to hold at least three images.
+                    TreeView1.Nodes.Add(Convert.ToString(reader1(0)), Convert.ToString(reader1(1)), 1, 2)
+                    count1 += 1
+                End While
+            Finally
+                ' The reader is closed before its command and connection are released.
+                If reader1 IsNot Nothing Then reader1.Close()
+                command1.Dispose()
+                connection1.Close()
+                connection1.Dispose()
+            End Try
             TreeView2.Nodes.Clear()
             TreeView2.ImageList = My.Forms.frmMain.ImageList2
             connection2 = New OleDbConnection(ProtectionHost.StringTable.GetString(480906))
             Dim sql2 As String = ProtectionHost.StringTable.GetString(481140)
             command2 = New OleDbCommand(sql2, connection2)
-            connection2.Open()
-            reader2 = command2.ExecuteReader()
-            count2 = 0
-            While reader2.Read()
-                TreeView2.Nodes.Add(CStr(reader2(0)), CStr(reader2(1)), 1, 2)
-                count2 += 1
-            End While
-            reader2.Close()
-            command2.Dispose()
-            connection2.Close()
-            connection2.Dispose()
+            Try
+                connection2.Open()
+                reader2 = command2.ExecuteReader()
+                count2 = 0
+                While reader2.Read()
+                    TreeView2.Nodes.Add(Convert.ToString(reader2(0)), Convert.ToString(reader2(1)), 1, 2)
+                    count2 += 1
+                End While
+            Finally
+                If reader2 IsNot Nothing Then reader2.Close()
+                command2.Dispose()
+                connection2.Close()
+                connection2.Dispose()
+            End Try
             ' The lock runs only after both trees have loaded; any exception above leaves the
             ' grids, buttons and menus editable.
             DataGridViewX1.ReadOnly = True
