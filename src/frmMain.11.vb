@@ -82,9 +82,9 @@ Partial Public Class frmMain
                 End If
 
                 ' The first row renumbered is back from the current row by twice the inserted
-                ' count. For example, current row 10 with 3 entries added starts renumbering at
+                ' count, but never before the first row. For example, current row 10 with 3 entries added starts renumbering at
                 ' row 5. Column 0 gets the 1-based row position.
-                For ro As Integer = (DataGridViewX2.CurrentCell.RowIndex) - rowCount * 2 + 1 To DataGridViewX2.Rows.Count - 1
+                For ro As Integer = Math.Max(0, (DataGridViewX2.CurrentCell.RowIndex) - rowCount * 2 + 1) To DataGridViewX2.Rows.Count - 1
                     DataGridViewX2.Rows(ro).Cells(0).Value = ro + 1
                 Next
                 LabelItem7.Text = ProtectionHost.StringTable.GetString(615214)
