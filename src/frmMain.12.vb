@@ -38,9 +38,8 @@ Partial Public Class frmMain
                 Exit Sub
             End If
 
-            ' The insert index is one less than the number of rows visible in the default view.
-            Dim p_he = biao.Defaultview.Count
-            p_he = p_he - 1
+            ' The insert index is just below the current row, so the pasted rows go in under it.
+            Dim p_he = Me.DataGridViewX2.CurrentCell.RowIndex + 1
 
             Dim zhangshi As Integer
             ' CopyArray is indexed as (field, row), so dimension 1 gives the number of rows to
