@@ -33,6 +33,7 @@ Partial Public Class frmMain
         ' The Jet 4.0 provider is 32-bit only, so the process must run as x86 to open this
         ' connection.
         con = New OleDbConnection("Provider=Microsoft.JET.OLEDB.4.0;Data Source=" & Application.StartupPath & "\data.mdb")
+        Try
         con.Open()
 
 
@@ -72,6 +73,8 @@ Partial Public Class frmMain
                 TaskDialog.Show("图片库文件错误", eTaskDialogIcon.Error, "郑重说明", "1：图片库文件中是图片数据库,可以插入损坏的图片解决这个提示;" & ex.ToString(), eTaskDialogButton.OK, eTaskDialogBackgroundColor.Green)
             End Try
         Loop
+        dr.Close()
+        com.Dispose()
         Dim sqls1 As String
         sqls1 = "select * from 字体样式表"
         Dim com1 As OleDbCommand = New OleDbCommand(sqls1, con)
@@ -281,12 +284,12 @@ Partial Public Class frmMain
 
             ' Only the exact text "FALSE" gives False, and any other value gives True. Column 3
             ' feeds the third grid column and column 2 the second.
-            If dr03(3) = "FALSE" Then
+            If dr03(3) & "" = "FALSE" Then
                 biax = False
             Else
                 biax = True
             End If
-            If dr03(2) = "FALSE" Then
+            If dr03(2) & "" = "FALSE" Then
                 biacx = False
             Else
                 biacx = True
@@ -322,8 +325,10 @@ Partial Public Class frmMain
 
         Next
 
+        Finally
         con.Close()
         con.Dispose()
+        End Try
 
         ' When the flag is set, column 11 is read as an ARGB integer for the row colour. A null
         ' gives -1, and a value that cannot be converted leaves that row's colour unchanged.
@@ -349,7 +354,7 @@ Partial Public Class frmMain
                 rg.DefaultCellStyle.BackColor = Color.FromArgb(Val(rg.Cells(11).Value))
             End If
             ' Rows whose column 1 begins with "公路" are shown grey and all others black.
-            If Mid(rg.Cells(1).Value, 1, 4) & "" <> "公路" Then
+            If Mid(rg.Cells(1).Value, 1, 2) & "" <> "公路" Then
                 rg.DefaultCellStyle.ForeColor = Color.Black
             Else
                 rg.DefaultCellStyle.ForeColor = Color.DarkGray
