@@ -10,6 +10,7 @@ Partial Public Class frmMain
         DataGridViewX6.Rows.Clear()
         Dim cnstr3 As String = "provider=Microsoft.Jet.OLEDB.4.0;data source=" & Application.StartupPath & "\item.mdb"
         Dim cn3 As New System.Data.OleDb.OleDbConnection(cnstr3)
+        Try
         cn3.Open()
         Dim dj3 As Integer = DataGridViewX2.Rows.Count
         Dim vRows As String()
@@ -34,7 +35,7 @@ Partial Public Class frmMain
                 Dim item As String = ""
                 Dim Chucang As String = ""
                 Dim Beizhu As String = ""
-                Dim strsql As String = "select item,ChuCang,beizhu from [" & DataGridViewX2.Rows(i).Cells(2).Value & "" & "最外层]"
+                Dim strsql As String = "select xh,item,ChuCang,beizhu from [" & DataGridViewX2.Rows(i).Cells(2).Value & "" & "最外层]"
                 Dim com As New System.Data.OleDb.OleDbCommand(strsql, cn3)
                 Dim da As System.Data.OleDb.OleDbDataReader
                 da = com.ExecuteReader
@@ -96,14 +97,17 @@ Partial Public Class frmMain
                         Dim comm As New System.Data.OleDb.OleDbCommand(renshu, cn3)
                         Dim dr As System.Data.OleDb.OleDbDataReader
                         dr = comm.ExecuteReader
+                        Try
                         While dr.Read
                             ' The first value is a 1-based running number. The last value is a new
                             ' GUID, so every row gets a distinct key. These rows carry no
                             ' percentage, so their amount is simply quantity × youzhang × dr(3).
                             Me.DataGridViewX6.Rows.Add(Me.DataGridViewX6.Rows.Count + 1, False, False, dr(1), "", "", "", "", dr(2), DataGridViewX2.Rows(i).Cells(5).Value, youzhang, DataGridViewX2.Rows(i).Cells(5).Value * youzhang, dr(3), Math.Round(CDbl(DataGridViewX2.Rows(i).Cells(5).Value * youzhang) * CDbl(dr(3) & ""), weishu), dr(4), dr(5), "", dr(6), DataGridViewX2.Rows(i).Cells(2).Value, listname, "[" & Fenlei & "]#", Guid.NewGuid.ToString)
                         End While
+                        Finally
                         dr.Close()
                         comm.Dispose()
+                        End Try
                     Next
                 Catch ex As Exception
                 End Try
@@ -118,15 +122,18 @@ Partial Public Class frmMain
                         Dim comm As New System.Data.OleDb.OleDbCommand(renshu, cn3)
                         Dim dr As System.Data.OleDb.OleDbDataReader
                         dr = comm.ExecuteReader
+                        Try
                         While dr.Read
                             ' The amount adds dr(7) as a percentage. For example, 2 × 3 × 10.5 ×
                             ' (1 + 20/100) = 75.6, rounded to weishu decimals with midpoints going
-                            ' to even. A blank or non-numeric dr(7) gives Val 0, which means no
+                            ' away from zero. A blank or non-numeric dr(7) gives Val 0, which means no
                             ' markup.
-                            Me.DataGridViewX6.Rows.Add(Me.DataGridViewX6.Rows.Count + 1, False, False, dr(13), dr(9), dr(10), dr(8), dr(11), dr(2), DataGridViewX2.Rows(i).Cells(5).Value, youzhang, DataGridViewX2.Rows(i).Cells(5).Value * youzhang, dr(3), Math.Round(CDbl(DataGridViewX2.Rows(i).Cells(5).Value * youzhang) * CDbl(dr(3) & "") * (1 + Val(dr(7) & "") / 100), weishu), dr(4), dr(5), dr(7), dr(6), DataGridViewX2.Rows(i).Cells(2).Value, listname, "[" & Fenlei & "]#", Guid.NewGuid.ToString)
+                            Me.DataGridViewX6.Rows.Add(Me.DataGridViewX6.Rows.Count + 1, False, False, dr(13), dr(9), dr(10), dr(8), dr(11), dr(2), DataGridViewX2.Rows(i).Cells(5).Value, youzhang, DataGridViewX2.Rows(i).Cells(5).Value * youzhang, dr(3), Math.Round(CDbl(DataGridViewX2.Rows(i).Cells(5).Value * youzhang) * CDbl(dr(3) & "") * (1 + Val(dr(7) & "") / 100), weishu, MidpointRounding.AwayFromZero), dr(4), dr(5), dr(7), dr(6), DataGridViewX2.Rows(i).Cells(2).Value, listname, "[" & Fenlei & "]#", Guid.NewGuid.ToString)
                         End While
+                        Finally
                         dr.Close()
                         comm.Dispose()
+                        End Try
                     Next
                 Catch ex As Exception
                 End Try
@@ -141,11 +148,14 @@ Partial Public Class frmMain
                         Dim comm As New System.Data.OleDb.OleDbCommand(renshu, cn3)
                         Dim dr As System.Data.OleDb.OleDbDataReader
                         dr = comm.ExecuteReader
+                        Try
                         While dr.Read
-                            Me.DataGridViewX6.Rows.Add(Me.DataGridViewX6.Rows.Count + 1, False, False, dr(13), dr(9), dr(10), dr(8), dr(11), dr(2), DataGridViewX2.Rows(i).Cells(5).Value, youzhang, DataGridViewX2.Rows(i).Cells(5).Value * youzhang, dr(3), Math.Round(CDbl(DataGridViewX2.Rows(i).Cells(5).Value * youzhang) * CDbl(dr(3) & "") * (1 + Val(dr(7) & "") / 100), weishu), dr(4), dr(5), dr(7), dr(6), DataGridViewX2.Rows(i).Cells(2).Value, listname, "[" & Fenlei & "]#", Guid.NewGuid.ToString)
+                            Me.DataGridViewX6.Rows.Add(Me.DataGridViewX6.Rows.Count + 1, False, False, dr(13), dr(9), dr(10), dr(8), dr(11), dr(2), DataGridViewX2.Rows(i).Cells(5).Value, youzhang, DataGridViewX2.Rows(i).Cells(5).Value * youzhang, dr(3), Math.Round(CDbl(DataGridViewX2.Rows(i).Cells(5).Value * youzhang) * CDbl(dr(3) & "") * (1 + Val(dr(7) & "") / 100), weishu, MidpointRounding.AwayFromZero), dr(4), dr(5), dr(7), dr(6), DataGridViewX2.Rows(i).Cells(2).Value, listname, "[" & Fenlei & "]#", Guid.NewGuid.ToString)
                         End While
+                        Finally
                         dr.Close()
                         comm.Dispose()
+                        End Try
                     Next
                 Catch ex As Exception
                 End Try
@@ -160,11 +170,14 @@ Partial Public Class frmMain
                         Dim comm As New System.Data.OleDb.OleDbCommand(renshu, cn3)
                         Dim dr As System.Data.OleDb.OleDbDataReader
                         dr = comm.ExecuteReader
+                        Try
                         While dr.Read
                             Me.DataGridViewX6.Rows.Add(Me.DataGridViewX6.Rows.Count + 1, False, False, dr(1), "", "", "", "", dr(2), DataGridViewX2.Rows(i).Cells(5).Value, youzhang, DataGridViewX2.Rows(i).Cells(5).Value * youzhang, dr(3), Math.Round(CDbl(DataGridViewX2.Rows(i).Cells(5).Value * youzhang) * CDbl(dr(3) & ""), weishu), dr(4), dr(5), "", dr(6), DataGridViewX2.Rows(i).Cells(2).Value, listname, "[" & Fenlei & "]#", Guid.NewGuid.ToString)
                         End While
+                        Finally
                         dr.Close()
                         comm.Dispose()
+                        End Try
                     Next
                 Catch ex As Exception
                 End Try
@@ -173,8 +186,10 @@ Partial Public Class frmMain
         Next
         ' The item database is closed before add.lee is opened, so only one Jet connection is open
         ' at a time.
+        Finally
         cn3.Close()
         cn3.Dispose()
+        End Try
 
         Dim cnstr As String = "provider=Microsoft.Jet.OLEDB.4.0;data source=" & Application.StartupPath & "\add.lee"
         Dim conn As New System.Data.OleDb.OleDbConnection(cnstr)
