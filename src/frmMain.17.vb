@@ -14,6 +14,7 @@ Partial Public Class frmMain
             Dim connection As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\syp.mdb")
 
             connection.Open()
+            Try
             Dim i As Integer = 1
             Dim le As Integer = 0
             Dim queryString As String = "select * from CustomList"
@@ -25,7 +26,7 @@ Partial Public Class frmMain
                 ' Price is reader(12) rounded to weishu places, and the total multiplies that
                 ' rounded price by reader(6). With weishu 2, 3.456 becomes 3.46, and a quantity of
                 ' 4 gives 13.84. A Null price becomes "" and CDbl throws.
-                DataGridViewX17.Rows.Add(i, False, False, reader(0), reader(1), reader(2), reader(3), reader(4), reader(5), "", "", Math.Round(CDbl(reader(12) & ""), weishu), reader(6), Math.Round(Math.Round(CDbl(reader(12) & ""), weishu) * (reader(6) & ""), weishu), reader(7), reader(8), reader(9), reader(10), "", "", reader(11), System.Guid.NewGuid.ToString)
+                DataGridViewX17.Rows.Add(i, False, False, reader(0), reader(1), reader(2), reader(3), reader(4), reader(5), "", "", Math.Round(CDbl(reader(12) & ""), weishu), reader(6), Math.Round(Math.Round(CDbl(reader(12) & ""), weishu) * (reader(6) & ""), weishu, MidpointRounding.AwayFromZero), reader(7), reader(8), reader(9), reader(10), "", "", reader(11), System.Guid.NewGuid.ToString)
                 DataGridViewX17.Rows(DataGridViewX17.Rows.Count - 1).DefaultCellStyle.BackColor = Color.FromArgb(&HFFD2EAF1)
                 le = le + 1
                 ' Only entries whose 铜材版本号 is non-empty are listed under the item, ordered by 操作人.
@@ -135,9 +136,14 @@ Partial Public Class frmMain
                 End If
             Next
 
-            connection.Close()
-            connection.Dispose()
+            Finally
+                connection.Close()
+                connection.Dispose()
+            End Try
 
+            For Each row As DataGridViewRow In DataGridViewX17.Rows
+                row.Cells(0).Value = CDbl(row.Cells(0).Value)
+            Next
             ' Numeric order keeps each item's components right after it, e.g. 2, 2.1, 2.2, 3.
             DataGridViewX17.Sort(DataGridViewX17.Columns(0), System.ComponentModel.ListSortDirection.Ascending)
         End If
