@@ -20,6 +20,7 @@ Partial Public Class frmMain
         CN = New OleDbConnection _
             ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\Material.mdb")
         CN.Open()
+        Try
         Dim CM As OleDbCommand
         Dim strsql1, strsql2 As String
         Dim zdh1 As Integer = 1
@@ -41,7 +42,7 @@ Partial Public Class frmMain
             rd2 = cm2.ExecuteReader
             While rd2.Read
                 '给Datagrid赋值
-                DataGridViewX17.Rows.Add(zdh1 & "." & zdh2, False, False, rd2.Item(0), rd2.Item(1), rd2.Item(2), rd2.Item(3), rd2.Item(4), rd2.Item(5), "", "", Math.Round(CDbl(rd2.Item(12) & ""), weishu), rd2.Item(6), Math.Round(Math.Round(CDbl(rd2.Item(12) & "") * CDbl(rd2.Item(6) & ""), weishu)), rd2.Item(7), rd2.Item(8), rd2.Item(9), rd2.Item(10), "", "", rd2.Item(11), Guid.NewGuid().ToString(), zdh1 & rd2.Item(11) & zdh1 & "." & zdh2)
+                DataGridViewX17.Rows.Add(zdh1 & "." & zdh2, False, False, rd2.Item(0), rd2.Item(1), rd2.Item(2), rd2.Item(3), rd2.Item(4), rd2.Item(5), "", "", Math.Round(NumOrZero(rd2.Item(12)), weishu), rd2.Item(6), Math.Round(NumOrZero(rd2.Item(12)) * NumOrZero(rd2.Item(6)), weishu), rd2.Item(7), rd2.Item(8), rd2.Item(9), rd2.Item(10), "", "", rd2.Item(11), Guid.NewGuid().ToString(), zdh1 & rd2.Item(11) & zdh1 & "." & zdh2)
                 DataGridViewX17.Rows(DataGridViewX17.Rows.Count() - 1).DefaultCellStyle.BackColor = Drawing.Color.AliceBlue
                 '给子组立
                 Dim strsql4 As String = "select distinct 子件 from BOM where 母件=? and 子件=?"
@@ -67,8 +68,10 @@ Partial Public Class frmMain
         End While
         rd1.Close()
         CM.Dispose()
+        Finally
         CN.Close()
         CN.Dispose()
+        End Try
 
         Dim drs As DataGridViewRow
         For Each drs In DataGridViewX17.Rows
@@ -83,9 +86,9 @@ Partial Public Class frmMain
         For i As Integer = 0 To DataGridViewX17.Rows.Count() - 1
             StrArray = Split(DataGridViewX17.Rows(i).Cells(0).Value.ToString, ".", -1)
             If i <> 0 Then
-                ' The child counter restarts whenever the first character of the number changes
+                ' The child counter restarts whenever the parent part of the number changes
                 ' from the previous row.
-                If Mid(DataGridViewX17.Rows(i).Cells(0).Value, 1, 1) <> Mid(DataGridViewX17.Rows(i - 1).Cells(0).Value, 1, 1) Then
+                If StrArray(0) <> Split(DataGridViewX17.Rows(i - 1).Cells(0).Value.ToString, ".", -1)(0) Then
                     xh3 = 1
                 End If
             End If
@@ -113,6 +116,7 @@ Partial Public Class frmMain
         CN = New OleDbConnection _
             ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\Material.mdb")
         CN.Open()
+        Try
         Dim CM As OleDbCommand
         Dim strsql As String = "Select Distinct 母件,ID from BOM_new_revise"
         CM = New OleDbCommand(strsql, CN)
@@ -166,8 +170,10 @@ Partial Public Class frmMain
             ' visible.
             If Split((drgv.Cells(0).Value & ""), "-").Length > 1 Then drgv.Visible = False
         Next
+        Finally
         CN.Close()
         CN.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
@@ -179,8 +185,10 @@ Partial Public Class frmMain
         CN = New OleDbConnection _
             ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\Material.mdb")
         CN.Open()
+        Dim tx As OleDbTransaction = CN.BeginTransaction()
+        Try
         Dim strSql As String = "delete * from BOM_new_M_C"
-        CM = New OleDbCommand(strSql, CN)
+        CM = New OleDbCommand(strSql, CN, tx)
         CM.ExecuteNonQuery()
         CM.Dispose()
         Dim recCount As Integer = DataGridViewX6.RowCount
@@ -195,7 +203,7 @@ Partial Public Class frmMain
             Next j
             sqlFeild += "?"
             Dim sqlQuery As String = "insert into BOM_new_M_C values(" & sqlFeild & ")"
-            CM = New OleDbCommand(sqlQuery, CN)
+            CM = New OleDbCommand(sqlQuery, CN, tx)
             For j = 0 To 21
                 ' Every value is sent as a string, and an empty cell becomes an empty string.
                 CM.Parameters.AddWithValue("?", DataGridViewX6.Rows(i).Cells(j).Value & "")
@@ -204,8 +212,19 @@ Partial Public Class frmMain
             CM.Dispose()
             sqlFeild = ""
         Next i
+        tx.Commit()
+        Catch
+            tx.Rollback()
+            Throw
+        Finally
         CN.Close()
         CN.Dispose()
+        End Try
     End Sub
+
+    Private Function NumOrZero(ByVal value As Object) As Double
+        If IsDBNull(value) Then Return 0
+        Return CDbl(value & "")
+    End Function
 
 End Class
