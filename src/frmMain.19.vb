@@ -60,10 +60,12 @@ Partial Public Class frmMain
 
                 Case "Progress Pencapaian Investasi"
                     LoadRowsFromDatabase()
+                    Conn.Close()
                     Exit Sub
 
                 Case "Realisasi Target Investasi"
                     LoadDetailRows()
+                    Conn.Close()
                     Exit Sub
 
                 Case "Realisasi Investasi"
@@ -72,13 +74,14 @@ Partial Public Class frmMain
                     If DataGridViewX6.Rows.Count = 0 Then
                         LoadSummaryRows()
                     End If
+                    Conn.Close()
                     Exit Sub
 
                 Case "Target Capaian Investasi"
                     ' colInfo is looked up by name on each row, so it must match a column the
                     ' query returns.
                     querycommand = "SELECT Distinct [JENIS_IZIN] from Izin_Terbit"
-                    colInfo = "TARGET"
+                    colInfo = "JENIS_IZIN"
 
                 Case "Investasi per Jenis Usaha (Sektor)"
                     querycommand = "SELECT Distinct [Bagian_Usaha] from Izin_Terbit"
@@ -89,6 +92,7 @@ Partial Public Class frmMain
                     colInfo = "Kec_Proyek_Izin"
 
                 Case Else
+                    Conn.Close()
                     ' Izin Terbit and Izin Cadangan load nothing here and jump to the end.
                     If TreeView3.SelectedNode.Text = "Izin Terbit" Or TreeView3.SelectedNode.Text = "Izin Cadangan" Then
                         GoTo xxx
@@ -105,6 +109,9 @@ Partial Public Class frmMain
                         querycommand2 = "SELECT * FROM Izin_Terbit WHERE [Izin_Terbit].[" & TreeView3.SelectedNode.Text.Replace("]", "") & "]=True"
                     ElseIf TreeView3.SelectedNode.Parent.Text = "Jenis Usaha" Then
                         querycommand2 = "SELECT * FROM Izin_Terbit WHERE [Izin_Terbit].[" & TreeView3.SelectedNode.Text.Replace("]", "") & "]=True"
+                    Else
+                        Conn2.Close()
+                        GoTo xxx
                     End If
                     Dim cmd2 As OleDb.OleDbCommand
                     cmd2 = New OleDb.OleDbCommand(querycommand2, Conn2)
