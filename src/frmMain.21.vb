@@ -75,9 +75,10 @@ Partial Public Class frmMain
                 datangge = DataGridViewX14
         End Select
         Dim fenshu As String = datangge.CurrentRow.Cells(6).Value & ""
-        ' After the Replace, the text must convert to a number; an empty cell fails here. Example:
+        ' After the Replace, the text must convert to a number; otherwise the handler ends here. Example:
         ' with weishu = 2, "12.5" becomes 0.125, and Math.Round rounds half to even, giving 0.12.
         fenshu = Replace(fenshu, CFsE("IIlIiv.IiEE"), "")
+        If Not IsNumeric(fenshu) Then Exit Sub
         fenshu = Math.Round(fenshu / 100, weishu)
         Dim zhanshi As Object = datangge.CurrentRow.Cells(3).Value & ""
         Dim tt As Object = datangge.CurrentRow.Cells(4).Value & ""
