@@ -54,14 +54,17 @@ Partial Public Class frmMain
     Private Sub ExecuteCommandAndClearPicture(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles 清除模板图片ToolStripMenuItem.Click
         'Delete Module
         Dim myConn As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" + Application.StartupPath + "\TempModule.mdb;PersistSecurityInfo=False")
-        myConn.Open()
         ' No WHERE clause, so every stored template row is removed.
         Dim sqlstr As String = "delete from Module"
         Dim myComm As New OleDbCommand(sqlstr, myConn)
-        myComm.ExecuteNonQuery()
-        myComm.Dispose()
-        myConn.Close()
-        myConn.Dispose()
+        Try
+            myConn.Open()
+            myComm.ExecuteNonQuery()
+        Finally
+            myComm.Dispose()
+            myConn.Close()
+            myConn.Dispose()
+        End Try
         'Delete Module
         PictureBox3.Image = Nothing
     End Sub
@@ -72,20 +75,24 @@ Partial Public Class frmMain
         Dim mySelect As String = "select data from module"
         Dim myComm As New OleDbCommand(mySelect, myConn)
         Dim temp() As Byte
-        myConn.Open()
-        Dim myReader As OleDbDataReader = myComm.ExecuteReader
-        Dim m As System.IO.MemoryStream
-        ' Each row replaces the last image, so only the final row shows. An empty table leaves the
-        ' picture cleared.
-        Do While myReader.Read
-            temp = myReader(0)
-            m = New System.IO.MemoryStream(temp)
-            PictureBox3.Image = Image.FromStream(m)
-        Loop
-        myReader.Close()
-        myComm.Dispose()
-        myConn.Close()
-        myConn.Dispose()
+        Dim myReader As OleDbDataReader = Nothing
+        Try
+            myConn.Open()
+            myReader = myComm.ExecuteReader
+            Dim m As System.IO.MemoryStream
+            ' Each row replaces the last image, so only the final row shows. An empty table leaves the
+            ' picture cleared.
+            Do While myReader.Read
+                temp = myReader(0)
+                m = New System.IO.MemoryStream(temp)
+                PictureBox3.Image = Image.FromStream(m)
+            Loop
+        Finally
+            If myReader IsNot Nothing Then myReader.Close()
+            myComm.Dispose()
+            myConn.Close()
+            myConn.Dispose()
+        End Try
         'Module Prview
     End Sub
 
