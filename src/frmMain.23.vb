@@ -240,6 +240,7 @@ Partial Public Class frmMain
             lj6.Close()
             lj6.Dispose()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -325,8 +326,8 @@ Partial Public Class frmMain
             mingxi = False
             Dim h As DataGridViewRow
             For Each h In Me.DataGridViewX6.Rows
-                ' Only rows whose first cell contains ";" are hidden.
-                If Split(h.Cells(0).Value, ";").Length > 1 Then
+                ' Only rows whose first cell contains "," are hidden.
+                If Split(h.Cells(0).Value, ",").Length > 1 Then
                     h.Visible = False
                 End If
                 Call UpdateProgress()
