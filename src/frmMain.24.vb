@@ -302,7 +302,7 @@ Partial Public Class frmMain
             For Each row As DataGridViewRow In DataGridViewX2.SelectedRows
                 ' The prefix is added only when the first four characters of column 1 differ from
                 ' this entry. The row text is also greyed.
-                If Mid(row.Cells(1).Value.ToString(), 1, 4) & "" <> ProtectionHost.StringTable.VcgeGGTmI(658298) Then
+                If Mid(row.Cells(1).Value & "", 1, 4) & "" <> ProtectionHost.StringTable.VcgeGGTmI(658298) Then
                     row.Cells(1).Value = ProtectionHost.StringTable.VcgeGGTmI(658310) & row.Cells(1).Value
                     row.DefaultCellStyle.ForeColor = System.Drawing.Color.DarkGray
                 End If
@@ -311,7 +311,7 @@ Partial Public Class frmMain
             ' A row with several selected cells is visited once per cell. Each visit repeats the
             ' four-character check against the updated value.
             For Each cell As DataGridViewCell In DataGridViewX2.SelectedCells
-                If Mid(DataGridViewX2.Rows(cell.RowIndex).Cells(1).Value.ToString(), 1, 4) & "" <> ProtectionHost.StringTable.VcgeGGTmI(658322) Then
+                If Mid(DataGridViewX2.Rows(cell.RowIndex).Cells(1).Value & "", 1, 4) & "" <> ProtectionHost.StringTable.VcgeGGTmI(658322) Then
                     DataGridViewX2.Rows(cell.RowIndex).Cells(1).Value = ProtectionHost.StringTable.VcgeGGTmI(658334) & DataGridViewX2.Rows(cell.RowIndex).Cells(1).Value
                     DataGridViewX2.Rows(cell.RowIndex).DefaultCellStyle.ForeColor = System.Drawing.Color.DarkGray
                 End If
