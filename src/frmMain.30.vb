@@ -272,8 +272,9 @@ lb1:
                 DataSourceReady = True
                 ReloadReportData()
             Catch ex As Exception
+                MessageBox.Show(ex.Message)
             Finally
-                ' Errors from the block above end here without a message; the wait form is closed
+                ' Errors from the block above are shown in a message; the wait form is closed
                 ' either way.
                 Frmwait.Close()
             End Try
