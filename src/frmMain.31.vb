@@ -180,22 +180,25 @@ Partial Public Class frmMain
         ' name.
         My.Computer.FileSystem.CopyFile(Application.StartupPath & "\用户模板\模板.accdb", SaveFileDialog5.FileName, True)
         Dim con4 As New System.Data.OleDb.OleDbConnection("Provider = Microsoft.ACE.OLEDB.12.0; Data Source =" + SaveFileDialog5.FileName + ";")
-        con4.Open()
-        For i As Integer = 0 To DataGridViewX16.Rows.Count - 1
-            ' OleDb parameters are positional, so the Add order must match the column list. Column
-            ' 4, the computed result, is not saved.
-            Dim sql As String = "insert into DuanZhuAll (序号,名称,公式,单位,备注) values(?,?,?,?,?)"
-            Dim cmd4 As New System.Data.OleDb.OleDbCommand(sql, con4)
-            cmd4.Parameters.AddWithValue("@序号", DataGridViewX16.Rows(i).Cells(0).Value & "")
-            cmd4.Parameters.AddWithValue("@名称", DataGridViewX16.Rows(i).Cells(1).Value & "")
-            cmd4.Parameters.AddWithValue("@公式", DataGridViewX16.Rows(i).Cells(2).Value & "")
-            cmd4.Parameters.AddWithValue("@单位", DataGridViewX16.Rows(i).Cells(3).Value & "")
-            cmd4.Parameters.AddWithValue("@备注", DataGridViewX16.Rows(i).Cells(5).Value & "")
-            cmd4.ExecuteNonQuery()
-            cmd4.Dispose()
-        Next
-        con4.Close()
-        con4.Dispose()
+        Try
+            con4.Open()
+            For i As Integer = 0 To DataGridViewX16.Rows.Count - 1
+                ' OleDb parameters are positional, so the Add order must match the column list. Column
+                ' 4, the computed result, is not saved.
+                Dim sql As String = "insert into DuanZhuAll (序号,名称,公式,单位,备注) values(?,?,?,?,?)"
+                Using cmd4 As New System.Data.OleDb.OleDbCommand(sql, con4)
+                    cmd4.Parameters.AddWithValue("@序号", DataGridViewX16.Rows(i).Cells(0).Value & "")
+                    cmd4.Parameters.AddWithValue("@名称", DataGridViewX16.Rows(i).Cells(1).Value & "")
+                    cmd4.Parameters.AddWithValue("@公式", DataGridViewX16.Rows(i).Cells(2).Value & "")
+                    cmd4.Parameters.AddWithValue("@单位", DataGridViewX16.Rows(i).Cells(3).Value & "")
+                    cmd4.Parameters.AddWithValue("@备注", DataGridViewX16.Rows(i).Cells(5).Value & "")
+                    cmd4.ExecuteNonQuery()
+                End Using
+            Next
+        Finally
+            con4.Close()
+            con4.Dispose()
+        End Try
         DataGridViewX18.Rows.Clear()
         ' The search covers subfolders, so the blank template itself is listed too.
         Dim files As System.Collections.ObjectModel.ReadOnlyCollection(Of String) = My.Computer.FileSystem.GetFiles(Application.StartupPath & "\用户模板\", FileIO.SearchOption.SearchAllSubDirectories, "*.accdb")
