@@ -21,6 +21,9 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
+        If Me.DataGridViewX2.CurrentCell.RowIndex + 1 >= Me.DataGridViewX2.Rows.Count Then
+            Exit Sub
+        End If
         If Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex + 1).Visible = True Then
             For i = Me.DataGridViewX2.CurrentCell.RowIndex + 1 To Me.DataGridViewX2.Rows.Count - 1
                 ' Collapsing stops at the first row marked "-". Expanding, below, stops at the
@@ -110,6 +113,7 @@ Partial Public Class frmMain
 
             Case "基本信息"
 
+                connection.Close()
                 LoadSummaryGrid()
                 HideMatchingFilterRows()
                 Me.mingxi = True
@@ -118,6 +122,7 @@ Partial Public Class frmMain
 
             Case "奖惩"
 
+                connection.Close()
                 LoadPrimaryRows()
                 HideMatchingFilterRows()
                 Me.mingxi = True
@@ -125,11 +130,13 @@ Partial Public Class frmMain
                 Exit Sub
             Case "资产处置"
 
+                connection.Close()
                 LoadReportRows()
                 mingxi = False
                 Exit Sub
             Case "人员调动"
 
+                connection.Close()
                 LoadSecondaryRows()
                 mingxi = False
                 Exit Sub
@@ -173,7 +180,7 @@ Partial Public Class frmMain
             Me.DataGridViewX20.RowCount = Me.DataGridViewX20.RowCount + 1
             rw += 1
             Dim ii As Integer = 0
-            For ii = 0 To 9
+            For ii = 0 To rrr.FieldCount - 1
                 Me.DataGridViewX20.Rows(rw).Cells(ii).Value = rrr(ii)
             Next
             Me.DataGridViewX20.Rows(rw).Cells(10).Value = rrr(0)
@@ -187,6 +194,7 @@ Partial Public Class frmMain
 
         rrr.Close()
         command.Dispose()
+        connection.Close()
         HideMatchingItemRows()
 
 
