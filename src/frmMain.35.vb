@@ -30,7 +30,7 @@ Partial Public Class frmMain
         ' Mid(..., 3) drops the first two characters of each menu text before comparing. The menu
         ' is shifted only when the chosen file matches none of the six slots, so reopening a
         ' listed file leaves the order unchanged.
-        If OpenFileDialog1.FileName <> Mid(ButtonItem19.Text, 3) And OpenFileDialog1.FileName <> Mid(ButtonItem155.Text, 3) And OpenFileDialog1.FileName <> Mid(ButtonItem154.Text, 3) And OpenFileDialog1.FileName <> Mid(ButtonItem153.Text, 3) And OpenFileDialog1.FileName <> Mid(ButtonItem152.Text, 3) And OpenFileDialog1.FileName <> Mid(ButtonItem50.Text, 3) Then
+        If OpenFileDialog10.FileName <> Mid(ButtonItem19.Text, 3) And OpenFileDialog10.FileName <> Mid(ButtonItem155.Text, 3) And OpenFileDialog10.FileName <> Mid(ButtonItem154.Text, 3) And OpenFileDialog10.FileName <> Mid(ButtonItem153.Text, 3) And OpenFileDialog10.FileName <> Mid(ButtonItem152.Text, 3) And OpenFileDialog10.FileName <> Mid(ButtonItem50.Text, 3) Then
             ' Slots are shifted oldest first. Each one takes the text of the next newer slot
             ' before that slot is overwritten, the previous ButtonItem50 entry is dropped, and
             ' ButtonItem152 receives the new file.
@@ -39,7 +39,7 @@ Partial Public Class frmMain
             ButtonItem155.Text = "" & Mid(ButtonItem154.Text, 3)
             ButtonItem154.Text = "" & Mid(ButtonItem153.Text, 3)
             ButtonItem153.Text = "" & Mid(ButtonItem152.Text, 3)
-            ButtonItem152.Text = "" & OpenFileDialog1.FileName
+            ButtonItem152.Text = "" & OpenFileDialog10.FileName
             mru_xieru()
         End If
 
@@ -51,6 +51,7 @@ Partial Public Class frmMain
         Dim acn As OleDbConnection
         acn = New OleDbConnection("" & Application.StartupPath & "")
         acn.Open()
+        Try
 
         Dim projectSql As String
         Dim projectCommand As OleDbCommand
@@ -82,6 +83,8 @@ Partial Public Class frmMain
                 TaskDialog.Show("", CType(18, eTaskDialogIcon), "", "" & ex.ToString(), CType(2, eTaskDialogButton), CType(4, eTaskDialogBackgroundColor))
             End Try
         End While
+        rdProject.Close()
+        projectCommand.Dispose()
 
         Dim infoSql As String
         Dim infoCommand As OleDbCommand
@@ -304,8 +307,10 @@ Partial Public Class frmMain
                     row.Visible = False
             End Select
         Next
+        Finally
         acn.Close()
         acn.Dispose()
+        End Try
 
         If shuaxinshifou Then
             For Each row As DataGridViewRow In DataGridViewX2.Rows '修改颜色
@@ -335,7 +340,7 @@ Partial Public Class frmMain
             If row.Cells(11).Value & "" = "16777215" Then
                 row.DefaultCellStyle.BackColor = Color.FromArgb(CInt(Val(row.Cells(11).Value)))
             End If
-            If Mid(row.Cells(1).Value, 1, 4) & "" <> "清单+" Then
+            If Mid(row.Cells(1).Value, 1, 3) & "" <> "清单+" Then
                 row.DefaultCellStyle.ForeColor = Color.Black
             Else
                 row.DefaultCellStyle.ForeColor = Color.DarkGray
