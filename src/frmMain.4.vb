@@ -41,11 +41,13 @@ Partial Public Class frmMain
         End If
         Dim myconnect As New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Persist Security Info=False;Data Source=" & fileName & "db.accdb")
         myconnect.Open()
+        Dim tran As OleDbTransaction = myconnect.BeginTransaction()
 
         ' Every existing row is deleted first, so a save overwrites the stored scheme rather than
         ' merging with it.
         Dim str6 As String = "delete * from 序列录入"
-        Dim OleDbCommand1 As New System.Data.OleDb.OleDbCommand(str6, myconnect)
+        Dim OleDbCommand1 As New System.Data.OleDb.OleDbCommand(str6, myconnect, tran)
+        Try
         OleDbCommand1.ExecuteNonQuery()
         '循环插入数据
         Dim ii As Integer
@@ -56,7 +58,8 @@ Partial Public Class frmMain
         strCmd = "insert into 序列录入 values(?,?,?,?,?,?,?,?)"
         ' Stops at RowCount - 2, so the final grid row is never written.
         For i = 0 To ii - 2
-            Dim OleDbCommand2 As New System.Data.OleDb.OleDbCommand(strCmd, myconnect)
+            Dim OleDbCommand2 As New System.Data.OleDb.OleDbCommand(strCmd, myconnect, tran)
+            Try
             For a = 0 To 7 '列计数
                 ' OLE DB "?" parameters bind by position, so columns 0–7 must match the table's
                 ' column order. Appending "" turns empty cells into empty strings.
@@ -64,18 +67,23 @@ Partial Public Class frmMain
             Next
 
             OleDbCommand2.ExecuteNonQuery()
+            Finally
             OleDbCommand2.Dispose()
+            End Try
         Next
+        tran.Commit()
+        Finally
         myconnect.Close()
         myconnect.Dispose()
         OleDbCommand1.Dispose()
+        End Try
         LabelItem7.Text = "序列录入方案保存完毕！"
     End Sub
 
     Public Sub DataGridView1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX2.CellEndEdit
         ' Only a value that differs from danyuangezhi triggers recalculation and invalidates the
         ' generated grids.
-        If DataGridViewX2.CurrentCell.Value.ToString & "" <> danyuangezhi Then
+        If DataGridViewX2.CurrentCell.Value & "" <> danyuangezhi Then
 
             danyangejieshubianji()
             chexiao_baocun()
@@ -101,7 +109,7 @@ Partial Public Class frmMain
             Dim n As Integer
             ' A "格数" row with nothing in column 2 has columns 2–7 cleared, so no quantity or total
             ' is left behind.
-            If DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(2).Value.ToString & "" = "" AndAlso DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(11).Value.ToString & "" = "格数" Then
+            If DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(2).Value & "" = "" AndAlso DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(11).Value & "" = "格数" Then
                 DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(2).Value = Nothing
                 DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(3).Value = Nothing
                 DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(4).Value = Nothing
@@ -123,7 +131,7 @@ Partial Public Class frmMain
                             DataGridViewX2.Rows(n).Cells(5).Value = Math.Round(Jisuan(str) / Val(DataGridViewX2.Rows(n).Cells(3).Value), weishu)
                         End If
 
-                        DataGridViewX2.Rows(n).Cells(7).Value = Math.Round(DataGridViewX2.Rows(n).Cells(5).Value * DataGridViewX2.Rows(n).Cells(6).Value, weishu)
+                        DataGridViewX2.Rows(n).Cells(7).Value = Math.Round(DataGridViewX2.Rows(n).Cells(5).Value * DataGridViewX2.Rows(n).Cells(6).Value, weishu, MidpointRounding.AwayFromZero)
 
                     Catch ex As Exception
                         ' A failed evaluation or multiplication leaves quantity and total as "0".
