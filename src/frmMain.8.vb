@@ -376,12 +376,12 @@ Partial Public Class frmMain
                 End If
             Else
                 ' With 100 or more rows, each call adds 100 / (num - 1) to ProgressFraction. Once
-                ' the total passes 1, the bar moves by one and the remainder is dropped. For
+                ' the total passes 1, the bar moves by one and the remainder is carried over. For
                 ' example, num = 200 adds about 0.503 per call, so the bar moves one step every
                 ' second call.
                 ProgressFraction = ProgressFraction + 100 / (num - 1)
                 ' The Value < 100 check above keeps this single step from going past 100.
-                If ProgressFraction > 1 Then : ToolStripProgressBar1.Value = ToolStripProgressBar1.Value + 1 : ProgressFraction = 0
+                If ProgressFraction > 1 Then : ToolStripProgressBar1.Value = ToolStripProgressBar1.Value + 1 : ProgressFraction = ProgressFraction - 1
                 End If
             End If
         End If
