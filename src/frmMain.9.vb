@@ -36,13 +36,13 @@ Partial Public Class frmMain
                                 If Val(row.Cells(3).Value & "") = 0 Then
 
 
-                                    ' Math.Round rounds halves to even by default, so 0.125 kept
-                                    ' to 2 places becomes 0.12, not 0.13.
+                                    ' Math.Round is told to round halves away from zero, so 0.125 kept
+                                    ' to 2 places becomes 0.13, not 0.12.
                                     row.Cells(5).Value = Jisuan(row.Cells(4).Value)
 
 
                                     '四舍五入函数，第一参数，四舍五入后结果，第二参数，保留小数位数
-                                    row.Cells(7).Value = Math.Round(row.Cells(5).Value * row.Cells(6).Value, weishu)
+                                    row.Cells(7).Value = Math.Round(row.Cells(5).Value * row.Cells(6).Value, weishu, MidpointRounding.AwayFromZero)
 
                                 Else
 
@@ -52,7 +52,7 @@ Partial Public Class frmMain
                                     row.Cells(5).Value = Jisuan(row.Cells(4).Value) / Val(row.Cells(3).Value)
 
                                     '四舍五入函数，第一参数，四舍五入后结果，第二参数，保留小数位数
-                                    row.Cells(7).Value = Math.Round(row.Cells(5).Value * row.Cells(6).Value, weishu)
+                                    row.Cells(7).Value = Math.Round(row.Cells(5).Value * row.Cells(6).Value, weishu, MidpointRounding.AwayFromZero)
 
 
                                 End If
