@@ -63,18 +63,22 @@ Partial Public Class frmMain
             Dim selectstring As String = "select * from modelsdb"
             Dim MyCommand As OleDbCommand = New OleDbCommand(selectstring, MyConnection)
             MyConnection.Open()
-            Dim MyReader As OleDbDataReader = MyCommand.ExecuteReader()
+            Dim MyReader As OleDbDataReader = Nothing
+            Try
+                MyReader = MyCommand.ExecuteReader()
 
-            While MyReader.Read()
-                ' The node key is the first field in brackets, the text is the second field, and
-                ' the image is index 1 of ImageList2.
-                TreeView1.Nodes.Add("[" & MyReader(0).ToString & "]", MyReader(1), 1)
-            End While
+                While MyReader.Read()
+                    ' The node key is the first field in brackets, the text is the second field, and
+                    ' the image is index 1 of ImageList2.
+                    TreeView1.Nodes.Add("[" & MyReader(0).ToString & "]", MyReader(1), 1)
+                End While
 
 
-            MyConnection.Close()
-            MyReader.Close()
-            MyCommand.Dispose()
+            Finally
+                MyConnection.Close()
+                If MyReader IsNot Nothing Then MyReader.Close()
+                MyCommand.Dispose()
+            End Try
             Dim p As New AlertPopup
             p.labelX2.Text = "Done"
             p.BackColor2 = Color.Lime
@@ -127,10 +131,10 @@ Partial Public Class frmMain
             TaskDialog.Show("Category selection failed.", eTaskDialogIcon.Warning, "Category not selected", "Choose a category to add the models.", eTaskDialogButton.Ok, eTaskDialogBackgroundColor.Blue)
 
         Else
+            Dim MyConnection As System.Data.OleDb.OleDbConnection = Nothing
             Try
 
 
-                Dim MyConnection As System.Data.OleDb.OleDbConnection
                 MyConnection = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\Project-Files\MODELS.MDB")
                 MyConnection.Open()
                 Dim tableName As String = "[" & ComboBox12.Text.Replace("]", "]]") & "]"
@@ -150,7 +154,7 @@ Partial Public Class frmMain
                     Dim MyCommand2 As OleDbCommand = New OleDbCommand(ding, MyConnection)
                     MyCommand2.Parameters.AddWithValue("@Buildings", CStr(DataGridViewX15.Rows.Item(i).Cells(1).Value))
                     MyCommand2.ExecuteNonQuery()
-                    If i = DataGridViewX15.Rows.Count - 2 Then MyCommand2.Dispose()
+                    MyCommand2.Dispose()
                 Next
 
                 MyConnection.Close()
@@ -163,6 +167,7 @@ Partial Public Class frmMain
                 p.Show()
 
             Catch ex As Exception
+                If MyConnection IsNot Nothing Then MyConnection.Dispose()
                 TaskDialog.Show("Failed to update selected category.", eTaskDialogIcon.Warning, "Update Failed", "Reason: " & ex.ToString(), eTaskDialogButton.Ok, eTaskDialogBackgroundColor.Blue)
             End Try
         End If
