@@ -195,6 +195,20 @@ Public Class QuotaEditorTests
         editor.Close()
     End Sub
 
+    ' A level chosen while the catalogue can't be read gives the error and comes back.
+    <Fact>
+    Public Sub ChoosingALevelWithTheCatalogueMissingComesBackWithTheError()
+        Dim editor As Form1 = OpenQuotaEditor()
+        Dim root As TreeNode = OpenCatalogueRoot(editor)
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "ProductCatalog.mdb"))
+        Try
+            MustReturn(Sub() Assert.ThrowsAny(Of Exception)(Sub() editor.TreeView1.SelectedNode = root.Nodes(0)))
+        Finally
+            PrepareProgramFolder()
+            editor.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub DoubleClickOnAQuotaRowOpensForm3OnThatRowWithItsLabourAndMaterials()
         Dim editor As Form1 = OpenQuotaEditor()
