@@ -191,6 +191,31 @@ Public Class Form3Tests
     End Sub
 
     <Fact>
+    Public Sub Catalogue_Save_WritesOnlyTheSelectedNodesRow()
+        Dim f = OpenCatalogueOnBeam()
+        f.TreeView1.SelectedNode = f.TreeView1.Nodes("1").Nodes("3")
+        AnswerNextDialog(DialogResult.OK)
+        f.保存ToolStripMenuItem.PerformClick()
+        Assert.Equal("3", Scalar("ribbonaccess.mdb", "select ID1 from 构件节点信息表 where ID=?", "矩形柱"))
+        Assert.Equal("2", Scalar("ribbonaccess.mdb", "select ID from 构件节点信息表 where ID1=?", "2"))
+        Assert.Equal("4", Scalar("ribbonaccess.mdb", "select name from 构件节点信息表 where ID1=?", "5"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Catalogue_InsertRow_AboveTheSelectedFirstRow()
+        Dim f = OpenCatalogueOnBeam()
+        Dim rows = f.DataGridViewX3.Rows.Count
+        f.DataGridViewX3.CurrentCell = f.DataGridViewX3.Rows(0).Cells(1)
+        f.DataGridViewX3.ClearSelection()
+        f.DataGridViewX3.Rows(0).Selected = True
+        f.插入一行ToolStripMenuItem.PerformClick()
+        Assert.Equal(rows + 1, f.DataGridViewX3.Rows.Count)
+        Assert.Equal("b", f.DataGridViewX3.Rows(1).Cells(1).Value)
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Catalogue_ImportedPicture_IsStored_ThenDeleted()
         Dim f = OpenCatalogueOnBeam()
         Dim leaf As Image = f.PictureBox2.Image
