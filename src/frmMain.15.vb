@@ -154,6 +154,14 @@ Partial Public Class frmMain
         tupian_lujing = Me.OpenFileDialog1.FileName
         '保存
         Dim blobfilebytes() As Byte
+        ' The file is opened read-only before the old picture is cleared, so a file that cannot
+        ' be opened leaves the stored picture as it was.
+        Dim fs As System.IO.FileStream
+        Try
+            fs = New System.IO.FileStream(tupian_lujing, System.IO.FileMode.Open, System.IO.FileAccess.Read, System.IO.FileShare.ReadWrite)
+        Catch ex As Exception
+            Exit Sub
+        End Try
 
         Dim my_accessconn As System.Data.OleDb.OleDbConnection = New System.Data.OleDb.OleDbConnection("data source = " & Application.StartupPath & "\access_database\data_process.mdb")
         my_accessconn.Open()
@@ -165,11 +173,7 @@ Partial Public Class frmMain
         cmd2.Dispose()
         Dim cn As New OleDbConnection
         Dim cmd As New OleDbCommand
-        ' The file must be writable as well as readable, since it is opened with ReadWrite access.
-        Dim fs As New System.IO.FileStream(tupian_lujing, System.IO.FileMode.Open, System.IO.FileAccess.ReadWrite)
-        ' ReDim takes an upper bound, so a 1,000-byte file gives 1,001 elements; Read fills
-        ' indices 0 to 999 and the last element stays 0.
-        ReDim blobfilebytes(fs.Length) '申请储存图片二进制数据的字节数组空间
+        ReDim blobfilebytes(fs.Length - 1) '申请储存图片二进制数据的字节数组空间
         fs.Read(blobfilebytes, 0, fs.Length)
         cmd.Connection = my_accessconn
         cmd.CommandText = "update init_select set picture=? where xianguan=?"
