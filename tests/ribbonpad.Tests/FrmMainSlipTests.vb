@@ -90,6 +90,23 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
+    ' frmMain.12.vb:42-75: rows copied together are pasted just below the current row, in the order
+    ' they stand (they went in before the last row, wherever the current row was).
+    <Fact>
+    Public Sub CopiedRowsArePastedInOrderBelowTheCurrentRow()
+        Dim main As frmMain = OpenMainWindow()
+        Dim table As DataTable = OpenRows(main, WorkingDatabase, New Object() {"1", "a"}, New Object() {"2", "b"}, New Object() {"3", "c"}, New Object() {"4", "d"})
+        CloseAlerts()
+        main.DataGridViewX2.ClearSelection()
+        main.DataGridViewX2.Rows(0).Selected = True
+        main.DataGridViewX2.Rows(1).Selected = True
+        main.ButtonItem15.PerformClick()
+        main.DataGridViewX2.CurrentCell = main.DataGridViewX2.Rows(1).Cells(1)
+        main.ButtonItem18.PerformClick()
+        Assert.Equal({"a", "b", "a", "b", "c", "d"}, table.Rows.Cast(Of DataRow)().Select(Function(row) row(1).ToString()).ToArray())
+        main.Close()
+    End Sub
+
     ' frmMain.10.vb:179-183: 刷新 drops the rows without a name, the last one too (the key check then
     ' read the row after the deleted one, past the end).
     <Fact>
