@@ -178,6 +178,24 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
+    ' frmMain.19.vb: the 'Target Capaian Investasi' leaf lists the project's permit types under it
+    ' (it read a column that its query lacks), and a permit type, whose parent has no query, loads
+    ' nothing (it ran an empty query).
+    <Fact>
+    Public Sub TargetLeafListsPermitTypes()
+        Dim main As frmMain = OpenMainWindow()
+        Dim project As String = IO.Path.Combine(ProjectFolder("target-projects"), "工程A.mdb")
+        Query(project, "create table Izin_Terbit (JENIS_IZIN TEXT)")
+        Query(project, "insert into Izin_Terbit values ('IMB')")
+        main.LabelItem6.Text = project
+        main.ButtonItem96.Checked = True
+        Dim target As TreeNode = main.TreeView3.Nodes(2).Nodes(0)
+        main.TreeView3.SelectedNode = target
+        Assert.Equal({"IMB"}, target.Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text).ToArray())
+        main.TreeView3.SelectedNode = target.Nodes(0)
+        main.Close()
+    End Sub
+
     ' frmMain.33.vb: with 加盟商 filled, every node of the 人员 tree but the three hidden or
     ' project-bound ones is taken by its handler; 资产处置 lists its records by month from 1, and
     ' the totals leave the list as it is.
@@ -243,6 +261,19 @@ Public Class MainWindowTests
         main.DataGridViewX6.Rows(1).Visible = False
         main.ButtonItem33.PerformClick()
         Assert.True(main.DataGridViewX6.Rows(1).Visible)
+        main.Close()
+    End Sub
+
+    ' frmMain.23.vb: a second click of the detail button hides the detail rows again.
+    <Fact>
+    Public Sub DetailButtonHidesDetailRowsAgain()
+        Dim main As frmMain = OpenMainWindow()
+        main.DataGridViewX6.Rows.Add("1")
+        main.DataGridViewX6.Rows.Add("1,1")
+        main.DataGridViewX6.Rows(1).Visible = False
+        main.ButtonItem33.PerformClick()
+        main.ButtonItem33.PerformClick()
+        Assert.False(main.DataGridViewX6.Rows(1).Visible)
         main.Close()
     End Sub
 
