@@ -418,6 +418,17 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
+    ' frmMain.33.vb: double-clicking a group header that is the grid's last row leaves the rows as they are.
+    <Fact>
+    Public Sub DoubleClickingLastRowHeaderChangesNothing()
+        Dim main As frmMain = OpenMainWindow()
+        OpenRows(main, Project, New Object() {"1", "a", "P-1"}, New Object() {"2", "组", "", "", "", "", "", "", "", "", "", "+"})
+        main.DataGridViewX2.CurrentCell = main.DataGridViewX2.Rows(1).Cells(1)
+        Raise(main.DataGridViewX2, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
+        Assert.True(main.DataGridViewX2.Rows(0).Visible AndAlso main.DataGridViewX2.Rows(1).Visible)
+        main.Close()
+    End Sub
+
     ' frmMain.36.vb: 构件库 opens the component catalogue.
     <Fact>
     Public Sub ComponentButtonOpensCatalogue()
