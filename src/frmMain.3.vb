@@ -153,13 +153,13 @@ Partial Public Class frmMain
                     ' 0 skips the division and avoids dividing by zero.
                     If Val(Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(3).Value & "") = 0 Then
 
-                        Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(7).Value = Math.Round(Jisuan(Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(6).Value) * Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(5).Value, weishu)
+                        Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(7).Value = Math.Round(Jisuan(Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(6).Value) * Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(5).Value, weishu, MidpointRounding.AwayFromZero)
 
                     Else
                         ' For example, Jisuan returns 12, cell 3 holds 4 and cell 5 holds 2: 12 /
-                        ' 4 * 2 = 6. Math.Round rounds halves to even, so 2.5 rounded to 0 places
-                        ' gives 2.
-                        Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(7).Value = Math.Round(Jisuan(Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(6).Value) / Val(Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(3).Value) * Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(5).Value, weishu)
+                        ' 4 * 2 = 6. Math.Round rounds halves away from zero, so 2.5 rounded to 0
+                        ' places gives 3.
+                        Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(7).Value = Math.Round(Jisuan(Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(6).Value) / Val(Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(3).Value) * Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex).Cells(5).Value, weishu, MidpointRounding.AwayFromZero)
 
 
                     End If
