@@ -168,9 +168,9 @@ Partial Public Class frmMain : Inherits DevComponents.DotNetBar.Office2007Ribbon
                         s2 = DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(5).Value & ""
                         s3 = DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(6).Value & ""
                         If s1 = 0 Then
-                            DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(7).Value = Math.Round(s2 * s3, weishu)
+                            DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(7).Value = Math.Round(s2 * s3, weishu, MidpointRounding.AwayFromZero)
                         Else
-                            DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(7).Value = Math.Round(s2 * s3 / s1, weishu)
+                            DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(7).Value = Math.Round(s2 * s3 / s1, weishu, MidpointRounding.AwayFromZero)
                         End If
                     Catch
                         DataGridViewX2.Rows(DataGridViewX2.CurrentCell.RowIndex).Cells(7).Value = ""
