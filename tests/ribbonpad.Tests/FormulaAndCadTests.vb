@@ -20,6 +20,7 @@ Public Class FormulaAndCadTests
     <InlineData("-(长+2.5)/3", "-5", "-125")>
     <InlineData("2*-3^2", "-18", "-450")>
     <InlineData("长*(8", "0", "0")>
+    <InlineData("长/5", "2.5", "63")>
     Public Sub ProjectGridFormulaGivesQuantity(ByVal formula As String, ByVal quantity As String, ByVal total As String)
         Dim main As frmMain = OpenMainWindow()
         Dim row As DataGridViewRow = OpenRow(main, "", "25", "")
@@ -29,6 +30,19 @@ Public Class FormulaAndCadTests
         EditCell(main.DataGridViewX2, 4, 0, formula)
         Assert.Equal(quantity, row.Cells(5).Value)
         Assert.Equal(total, row.Cells(7).Value)
+        main.Close()
+    End Sub
+
+    ' On the 一般 tab, 复制行 recomputes every row; a total that ends on a half is rounded up (四舍五入).
+    <Fact>
+    Public Sub RecalculatingRoundsHalfTotalsUp()
+        Dim main As frmMain = OpenMainWindow()
+        Dim row As DataGridViewRow = OpenRow(main, "", "25", "")
+        row.Cells(4).Value = "2.5"
+        main.TabControl1.SelectedTab = main.TabItem8
+        main.ButtonItem15.PerformClick()
+        Assert.Equal("63", row.Cells(7).Value)
+        CloseAlerts()
         main.Close()
     End Sub
 
