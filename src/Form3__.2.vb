@@ -413,7 +413,7 @@ Partial Public Class Form3构件
         conn.Dispose()
     End Sub
 
-    Private Sub HandleTreeMouse(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TabControl1.MouseClick
+    Private Sub IgnoreTabMouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TabControl1.MouseClick
 
     End Sub
 
@@ -425,7 +425,7 @@ Partial Public Class Form3构件
         TreeView2.CollapseAll()
     End Sub
 
-    Private Sub IgnoreFormEvent(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
+    Private Sub IgnorePictureClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBox2.Click
 
     End Sub
 
@@ -433,11 +433,11 @@ Partial Public Class Form3构件
 
     End Sub
 
-    Private Sub E5QCiclHT(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX1.CellContentClick
+    Private Sub IgnoreGridContentClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX1.CellContentClick
 
     End Sub
 
-    Private Sub IgnoreFormClosing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip3.Opening
+    Private Sub IgnoreMenuOpening(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip3.Opening
 
     End Sub
 End Class
