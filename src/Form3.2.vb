@@ -8,7 +8,7 @@ Partial Public Class Form3
     ''' Reloads every list and tree on this form from the row selected in Form1.DataGridViewX3,
     ''' looking up each entry in the local theme database.
     ''' </summary>
-    Private Sub OnLoadDataClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub LoadFromSelectedQuotaRow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         TabControl1.SelectedTab = TabItem1
         '清空所有列表
         DataGridViewX1.Rows.Clear()

@@ -51,7 +51,7 @@ Partial Public Class Form3
 
         Dim yazı = ""
         For i As Integer = 0 To DataGridViewX1.Rows.Count - 1
-            ' Each row becomes "name=quantity；", the form in which OnLoadDataClick reads the list
+            ' Each row becomes "name=quantity；", the form in which LoadFromSelectedQuotaRow reads the list
             ' back, so the main grid holds one text per list.
             yazı += DataGridViewX1.Rows(i).Cells(1).Value & "=" & DataGridViewX1.Rows(i).Cells(2).Value & "；"
         Next
