@@ -222,7 +222,7 @@ Partial Public Class frmMain
         myoleconmypic.Dispose()
     End Sub
 
-    Private Sub HandleGridMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridViewX1.MouseDoubleClick
+    Private Sub HandleGridMouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridViewX1.MouseDoubleClick
         ' Twenty or more rows block any addition: the warning shows and nothing is added.
         If Me.DataGridViewX2.Rows.Count > 19 Then
             TaskDialog.Show("由于程序暂不能限制打印页数，新增数据量不能超过当页数据量：" & vbCrLf & vbCrLf & "（当前页最大容纳数据20条，原有18条！）" & vbCrLf & "超过部分的数据记录，将有可能打印时打印不到。", eTaskDialogIcon.Exclamation, "  警告：数据条数超出当页容量", "超过部分的数据记录，将有可能打印时打印不到。", eTaskDialogButton.Yes, eTaskDialogBackgroundColor.Red)

@@ -166,8 +166,8 @@ Partial Public Class frmMain
 xxx:
     End Sub
 
-    Private Sub OnGridCellClick2(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridViewX6.CellDoubleClick
-        ' A click on any cell moves the current cell to column 0 of the same row.
+    Private Sub OnGridCellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridViewX6.CellDoubleClick
+        ' A double click on any cell moves the current cell to column 0 of the same row.
         DataGridViewX6.CurrentCell = DataGridViewX6.CurrentRow.Cells(0)
     End Sub
 

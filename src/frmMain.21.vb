@@ -49,7 +49,7 @@ Partial Public Class frmMain
         TreeView3.SelectedNode = Nothing
     End Sub
 
-    Private Sub OnTabGridCellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX7.CellEndEdit, DataGridViewX8.CellEndEdit, DataGridViewX9.CellEndEdit, DataGridViewX10.CellEndEdit, DataGridViewX11.CellEndEdit, DataGridViewX12.CellEndEdit, DataGridViewX13.CellEndEdit, DataGridViewX14.CellEndEdit
+    Private Sub OnTabGridCellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX7.CellEndEdit, DataGridViewX8.CellEndEdit, DataGridViewX9.CellEndEdit, DataGridViewX10.CellEndEdit, DataGridViewX11.CellEndEdit, DataGridViewX12.CellEndEdit, DataGridViewX13.CellEndEdit, DataGridViewX14.CellEndEdit
         LabelItem7.Text = CFsE("Ivvv.EVqeahG")
         ' This is set before any check, so every cell click marks a change, even one that rebuilds
         ' nothing.

@@ -80,7 +80,7 @@ Partial Public Class frmMain
         LabelItem7.Text = "序列录入方案保存完毕！"
     End Sub
 
-    Public Sub DataGridView1_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX2.CellEndEdit
+    Public Sub DataGridViewX2_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridViewX2.CellEndEdit
         ' Only a value that differs from danyuangezhi triggers recalculation and invalidates the
         ' generated grids.
         If DataGridViewX2.CurrentCell.Value & "" <> danyuangezhi Then
