@@ -89,9 +89,8 @@ Partial Public Class frmMain
         ' Each call starts another AutoCAD instance and replaces the reference held in
         ' _acadApplication.
         _acadApplication = CreateObject("AutoCAD.Application", "")
-        Dim thand As New IntPtr(_acadApplication.HWND)
         ' Reparents AutoCAD's main window into the panel so it is drawn inside this form.
-        SetParent(CInt(thand), CInt(NavigationPanePanel13.Handle))
+        SetParent(New IntPtr(_acadApplication.HWND), NavigationPanePanel13.Handle)
         _acadApplication.Visible = False
         _acadApplication.WindowState = AcWindowState.acMax
 
@@ -100,8 +99,7 @@ Partial Public Class frmMain
     Private Sub EmbedAutoCadPanel11(sender As System.Object, e As System.EventArgs) Handles ButtonItem68.Click
 
         _acadApplication = CreateObject("AutoCAD.Application", "")
-        Dim thand As New IntPtr(_acadApplication.HWND)
-        SetParent(CInt(thand), CInt(NavigationPanePanel11.Handle))
+        SetParent(New IntPtr(_acadApplication.HWND), NavigationPanePanel11.Handle)
         _acadApplication.Visible = False
         _acadApplication.WindowState = AcWindowState.acMax
 

@@ -19,8 +19,4 @@ Friend Module User32
         Return oldParent.Handle
     End Function
 
-    Public Function SetParent(ByVal hWndChild As Integer, ByVal hWndNewParent As Integer) As Integer
-        Return SetParent(New IntPtr(hWndChild), New IntPtr(hWndNewParent)).ToInt32()
-    End Function
-
 End Module
