@@ -111,7 +111,7 @@ Partial Public Class frmMain
 
                     While drhyt_item.Read()
                         ' Rows whose second column is empty or null add no node.
-                        If (CStr(drhyt_item(1).ToString + "") = "") Then
+                        If (drhyt_item(1).ToString + "" = "") Then
 
                         Else
                             TreeView1.SelectedNode.Nodes.Add("", CStr(drhyt_item(1)))

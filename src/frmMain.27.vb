@@ -166,7 +166,7 @@ Partial Public Class frmMain
 
         Dim strDigit As String = "零壹贰叁肆伍陆柒捌玖", M As String = "分角元拾佰仟万拾佰仟亿拾佰仟"
 
-        Dim i, j As Integer, chrPrice As Char
+        Dim i As Integer
         iDie = String.Empty
         RestVal = String.Empty
         Dim LongPrice As String = String.Empty

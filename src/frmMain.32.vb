@@ -132,7 +132,6 @@ Partial Public Class frmMain
     Private Sub OnSaveRecordsClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonItem87.Click
 
         Dim DbCnn As OleDbConnection
-        Dim DbDA As OleDbDataAdapter
         Dim dbCommand As OleDbCommand
         Dim SQL As String
 
