@@ -49,7 +49,8 @@ Partial Public Class frmMain
             Dim i As Integer
             Dim newRow5 As DataRow
             ' Every row goes in at the same index, so each new row pushes the earlier ones down
-            ' and they end up in reverse order.
+            ' and they end up in the reverse of CopyArray's order; the copy fills CopyArray from
+            ' SelectedRows, last selected first, so rows selected top-down keep their grid order.
             For i = 0 To zhangshi - 1
                 newRow5 = biao.NewRow
                 ' Column 12 gets a new Guid, so a pasted row never shares that value with the row

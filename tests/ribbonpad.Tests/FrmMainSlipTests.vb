@@ -3,8 +3,8 @@ Imports DevComponents.DotNetBar
 Imports ribbonpad
 
 ''' <summary>
-''' The plain slips of frmMain's jobs, mended in place: each test runs the job from the main window
-''' as the program does (a button, a node, a cell) and fails on the slip.
+''' Steps of frmMain's jobs that once went wrong: each test runs the job from the main window as the
+''' program does (a button, a node, a cell) and fails where that step goes wrong.
 ''' </summary>
 Public Class FrmMainSlipTests
 
