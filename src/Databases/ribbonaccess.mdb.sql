@@ -1,4 +1,4 @@
--- The node tables of Form3构件's catalogue editor (Form3__.2.vb); keys are text. The catalogue roots (编号) are the jjcategory IDs of db.mdb whose children the tree loads.
+-- The node tables of Form3构件's catalogue editor (Form3__.Editing.vb); keys are text. The catalogue roots (编号) are the jjcategory IDs of db.mdb whose children the tree loads.
 CREATE TABLE 构件目录信息表 (编号 TEXT, 名称 TEXT, 目录 TEXT, 原目录ID TEXT, 转换名称 TEXT);
 INSERT INTO 构件目录信息表 VALUES ('1', '混凝土构件', '1', '', ''), ('4', '砌体构件', '4', '', '');
 -- A node (ID) under its catalogue (目录) and parent (name, ID1 the node again), with its imported picture.
