@@ -1,5 +1,5 @@
 ''' <summary>
-''' The new-UCS dialog that the quota editor opens (Form1.7.vb).
+''' The new-UCS dialog that the quota editor opens (Form1.CutCopyAndQuotaRows.vb).
 ''' </summary>
 Public Class XinJianUCS
     Inherits DevComponents.DotNetBar.Office2007Form
