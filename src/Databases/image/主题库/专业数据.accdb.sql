@@ -1,4 +1,4 @@
--- The theme library of Form3 (Form3.2.vb): node types and travel types looked up by 序号 or 子类, the 专业范围 of each 标题, and the four side trees (column 0 the node key, column 1 the text; detailer and travelynode add columns 8 to 11 to the text).
+-- The theme library of Form3 (Form3.Load.vb): node types and travel types looked up by 序号 or 子类, the 专业范围 of each 标题, and the four side trees (column 0 the node key, column 1 the text; detailer and travelynode add columns 8 to 11 to the text).
 -- travenodetype: a labour entry (序号) of a quota row's 综合工日 list; Form3 puts 标题, 简称 and 地形分类 into the cells that CalculateTotals reads as its standard, market and cost prices.
 CREATE TABLE travenodetype (标题 TEXT, 简称 TEXT, 地形分类 TEXT, 序号 TEXT);
 INSERT INTO travenodetype VALUES ('85', '120', '100', '普工'), ('110', '160', '140', '技工');
