@@ -1,5 +1,5 @@
 ''' <summary>
-''' The parameters dialog that the parameter-file page opens (frmMain.32.vb OnShowFormClick).
+''' The parameters dialog that the parameter-file page opens (frmMain.ParameterFiles.vb OnShowFormClick).
 ''' </summary>
 Public Class Canshu
     Inherits DevComponents.DotNetBar.Office2007Form

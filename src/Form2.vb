@@ -1,5 +1,5 @@
 ''' <summary>
-''' The modal dialog that frmMain.27.vb ShowModalForm opens.
+''' The modal dialog that frmMain.RibbonAndEmbedding.vb ShowModalForm opens.
 ''' </summary>
 Public Class Form2
     Inherits DevComponents.DotNetBar.Office2007Form

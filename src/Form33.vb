@@ -1,5 +1,5 @@
 ''' <summary>
-''' The pane that the main window embeds in Panel1 (frmMain.27.vb EmbedChildForms).
+''' The pane that the main window embeds in Panel1 (frmMain.RibbonAndEmbedding.vb EmbedChildForms).
 ''' </summary>
 Public Class Form33
     Inherits DevComponents.DotNetBar.Office2007Form

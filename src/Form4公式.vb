@@ -1,5 +1,5 @@
 ''' <summary>
-''' The formula pane that the main window embeds in Panel9 (frmMain.27.vb EmbedChildForms).
+''' The formula pane that the main window embeds in Panel9 (frmMain.RibbonAndEmbedding.vb EmbedChildForms).
 ''' </summary>
 Public Class Form4公式
     Inherits DevComponents.DotNetBar.Office2007Form

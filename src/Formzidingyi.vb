@@ -1,5 +1,5 @@
 ''' <summary>
-''' The custom pane that the main window embeds in Panel4 (frmMain.27.vb EmbedChildForms), with the row menu that the main window switches off there.
+''' The custom pane that the main window embeds in Panel4 (frmMain.RibbonAndEmbedding.vb EmbedChildForms), with the row menu that the main window switches off there.
 ''' </summary>
 Public Class Formzidingyi
     Inherits DevComponents.DotNetBar.Office2007Form

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' The document-line editor (单据编辑): the grid of document lines that the main window fills from
-''' oa.mdb (frmMain.26.vb RefreshAllData), with a row menu to insert a blank line above the current
+''' oa.mdb (frmMain.TextMenuAndRefresh.vb RefreshAllData), with a row menu to insert a blank line above the current
 ''' one or delete the current line.
 ''' </summary>
 Public Class Form单据编辑

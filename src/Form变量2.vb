@@ -1,5 +1,5 @@
 ''' <summary>
-''' The variables pane that the main window embeds in Panel8 (frmMain.27.vb): a grid of five columns that the rows of the project's table 变量2 fill.
+''' The variables pane that the main window embeds in Panel8 (frmMain.RibbonAndEmbedding.vb): a grid of five columns that the rows of the project's table 变量2 fill.
 ''' </summary>
 Public Class Form变量2
     Inherits DevComponents.DotNetBar.Office2007Form

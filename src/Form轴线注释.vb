@@ -1,5 +1,5 @@
 ''' <summary>
-''' The axis-annotation pane that the main window embeds in Panel2 (frmMain.27.vb EmbedChildForms).
+''' The axis-annotation pane that the main window embeds in Panel2 (frmMain.RibbonAndEmbedding.vb EmbedChildForms).
 ''' </summary>
 Public Class Form轴线注释
     Inherits DevComponents.DotNetBar.Office2007Form

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The wait form shown while the report data loads (frmMain.27.vb, frmMain.30.vb): a picture and a
+''' The wait form shown while the report data loads (frmMain.RibbonAndEmbedding.vb, frmMain.ReportData.vb): a picture and a
 ''' progress bar that jindu moves on.
 ''' </summary>
 Public Class Frmwait

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The path (PLC) window that the CAD tab opens (frmMain.12.vb ShowTabForm).
+''' The path (PLC) window that the CAD tab opens (frmMain.RowCommands.vb ShowTabForm).
 ''' </summary>
 Public Class lujin_plc
     Inherits DevComponents.DotNetBar.Office2007Form

@@ -1,2 +1,2 @@
--- The picture of the current module (frmMain.22.vb): one image in data.
+-- The picture of the current module (frmMain.ModulePictureAndBranches.vb): one image in data.
 CREATE TABLE Module (data BLOB);

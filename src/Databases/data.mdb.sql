@@ -2,7 +2,7 @@
 -- aisbdConnectionString; frmMain reads it as StartupPath & "\data.mdb"). Its tables: gclys, the
 -- project grid (column 12, GUID, is the row key); the report tables, each kind with a plain set of
 -- text columns after what its name says, keyed by an AutoNumber Id; t_item, the item names under a
--- node of TreeView1 by its name (frmMain.2.vb): the 单据 kinds key<id>P-0, the models [<key>].
+-- node of TreeView1 by its name (frmMain.CategoryTree.vb): the 单据 kinds key<id>P-0, the models [<key>].
 CREATE TABLE gclys (序号 TEXT, 编号 TEXT, 名称 TEXT, 系数 TEXT, 计算式 TEXT, 数量 TEXT, 单价 TEXT, 合价 TEXT, 封装 TEXT, 包号 TEXT, 附注 TEXT, 标记 TEXT, GUID TEXT PRIMARY KEY, 说明 TEXT, 单位 TEXT, 状态 TEXT, 描述 TEXT, 数控量 TEXT, 规格 TEXT, 件数 TEXT, 备注 TEXT, 扩展1 TEXT, 扩展2 TEXT);
 INSERT INTO gclys (序号, 编号, 名称, 系数, 计算式, 数量, 单价, 合价, 封装, 包号, 附注, 标记, GUID, 说明, 单位, 状态, 描述, 数控量, 规格, 件数, 备注, 扩展1, 扩展2) VALUES ('1', 'A-1', '基础土方开挖', '', '12.5*8*1.8', '180', '25', '4500', '', '', '', '', 'b8a1abcd-1a69-46c7-8da4-f9fc3c6da5d7', '', 'm3', '', '', '', '', '', '', '', '');
 INSERT INTO gclys (序号, 编号, 名称, 系数, 计算式, 数量, 单价, 合价, 封装, 包号, 附注, 标记, GUID, 说明, 单位, 状态, 描述, 数控量, 规格, 件数, 备注, 扩展1, 扩展2) VALUES ('2', 'A-2', 'C30混凝土基础', '', '12.5*8*0.5', '50', '480', '24000', '', '', '', '', '1710cf53-27ac-435a-ba97-c643656412a9', '', 'm3', '', '', '', '', '', '', '', '');

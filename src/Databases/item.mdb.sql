@@ -1,4 +1,4 @@
--- Item make-up (frmMain.16.vb ExportToDatabase): "<code>最外层" gives the "|"-lists of "table#factor" for one item code; each listed table is read by position (1 name, 2 unit, 3 unit price, 4-6 shown, 7 markup %, 8-11 shown, 13 full name).
+-- Item make-up (frmMain.ItemExport.vb ExportToDatabase): "<code>最外层" gives the "|"-lists of "table#factor" for one item code; each listed table is read by position (1 name, 2 unit, 3 unit price, 4-6 shown, 7 markup %, 8-11 shown, 13 full name).
 CREATE TABLE "010101最外层" (xh TEXT, item TEXT, ChuCang TEXT, beizhu TEXT);
 INSERT INTO "010101最外层" VALUES ('人工#1|', '材料#2|', '', '');
 CREATE TABLE 人工 (编号 TEXT, 名称 TEXT, 单位 TEXT, 单价 REAL, 品牌 TEXT, 供应商 TEXT, 备注 TEXT, 加价率 TEXT, 型号 TEXT, 规格 TEXT, 材质 TEXT, 产地 TEXT, 类别 TEXT, 全称 TEXT);

@@ -21,7 +21,7 @@ Public Class DatabaseTests
         main.Close()
     End Sub
 
-    ' frmMain.32.vb: 保存 writes the sheet over the parameter file's rows ("DELETE  * FROM", then
+    ' frmMain.ParameterFiles.vb: 保存 writes the sheet over the parameter file's rows ("DELETE  * FROM", then
     ' an insert whose "?" take the values in the order added), and choosing the file reads them back.
     <Fact>
     Public Sub SavedSheetIsReadBackFromItsParameterFile()

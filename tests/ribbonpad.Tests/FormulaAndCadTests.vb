@@ -3,7 +3,8 @@ Imports ribbonpad
 
 ''' <summary>
 ''' Formulas typed into the project grid and the totals sheet, computed through Jisuan and
-''' EvaluateScript (frmMain.4, 5, 22, 31), and the AutoCAD buttons (frmMain.27, 32).
+''' EvaluateScript (frmMain.ProjectGridEdit, FormulaEvaluation, ModulePictureAndBranches, Totals), and
+''' the AutoCAD buttons (frmMain.RibbonAndEmbedding, ParameterFiles).
 ''' </summary>
 Public Class FormulaAndCadTests
 

@@ -25,7 +25,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.2.vb:51/54: a code whose 2nd and 3rd characters are "/J" or "/R" gets its own image;
+    ' frmMain.CategoryTree.vb:51/54: a code whose 2nd and 3rd characters are "/J" or "/R" gets its own image;
     ' :92: with the code list (password.MDB) unreadable, the leaf still lists its items from DATA.MDB
     ' instead of looping without end.
     <Fact>
@@ -44,7 +44,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.26.vb: 载入数据 at the start selects the first 单据 kind, whose items (DATA.MDB t_item)
+    ' frmMain.TextMenuAndRefresh.vb: 载入数据 at the start selects the first 单据 kind, whose items (DATA.MDB t_item)
     ' must be there for its first child to be selected next, and fills the order list and the document lines.
     <Fact>
     Public Sub LoadingDataShowsTheDocumentTreeAndLists()
@@ -58,7 +58,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.7.vb:23: clicking a row reads its material from STD.ACCDB in the program folder
+    ' frmMain.RecordDetails.vb:23: clicking a row reads its material from STD.ACCDB in the program folder
     ' (the path lacked its "\"); :36: a material with no substitutes (替代品 NULL) goes on to its
     ' formulas instead of failing.
     <Fact>
@@ -73,7 +73,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.9.vb/12.vb: rows copied (复制) are pasted by 粘贴 (ntyesorno was never set, so every
+    ' frmMain.RecalculateCheckCopy.vb/RowCommands.vb: rows copied (复制) are pasted by 粘贴 (ntyesorno was never set, so every
     ' paste said "未检测到可粘贴内容").
     <Fact>
     Public Sub CopiedRowIsPasted()
@@ -90,7 +90,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.12.vb:42-75: rows copied together are pasted just below the current row, in the order
+    ' frmMain.RowCommands.vb:42-75: rows copied together are pasted just below the current row, in the order
     ' they stand (they went in before the last row, wherever the current row was).
     <Fact>
     Public Sub CopiedRowsArePastedInOrderBelowTheCurrentRow()
@@ -107,7 +107,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.10.vb:179-183: 刷新 drops the rows without a name, the last one too (the key check then
+    ' frmMain.SubmitAndRowStyles.vb:179-183: 刷新 drops the rows without a name, the last one too (the key check then
     ' read the row after the deleted one, past the end).
     <Fact>
     Public Sub RefreshDropsUnnamedLastRow()
@@ -121,7 +121,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.13.vb:130: each ticked formula line counts the group rows above anew (the count ran on
+    ' frmMain.FormulaLines.vb:130: each ticked formula line counts the group rows above anew (the count ran on
     ' from one ticked line to the next).
     <Fact>
     Public Sub FormulaLinesEachTakeTheirGroup()
@@ -135,7 +135,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.17.vb:120: the price list numbers its parts from 1 (the renumbering ran four times on).
+    ' frmMain.PriceLimitRows.vb:120: the price list numbers its parts from 1 (the renumbering ran four times on).
     <Fact>
     Public Sub PriceListNumbersPartsFromOne()
         Dim main As frmMain = OpenMainWindow()
@@ -147,7 +147,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.20.vb: a tick of either box takes every sheet line that it replaces off the sheet
+    ' frmMain.FormulaSheetClick.vb: a tick of either box takes every sheet line that it replaces off the sheet
     ' (removing while walking the rows stopped the walk under Mono, and skipped the next line on
     ' Windows).
     <Fact>
@@ -174,7 +174,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.20.vb:437-447: a ticked property's sheet line, numbered 1, gets its formula and
+    ' frmMain.FormulaSheetClick.vb:437-447: a ticked property's sheet line, numbered 1, gets its formula and
     ' result (the sheets kept a blank entry line, which took the number and the two cells).
     <Fact>
     Public Sub TickedPropertyLineGetsItsFormulaAndResult()
@@ -188,7 +188,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.25.vb: rows marked 失效 (DY失效) lose the mark by 全部恢复 and by 恢复 on selected cells,
+    ' frmMain.MarksAndPages.vb: rows marked 失效 (DY失效) lose the mark by 全部恢复 and by 恢复 on selected cells,
     ' and the pages (上一个, 下一个) show them grey (those four tested the prefix DY有效, never written).
     <Fact>
     Public Sub MarkedRowsAreUnmarkedAndShownGrey()
@@ -218,7 +218,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.26.vb:52: 上移 on 材料出库单明细 moves the line of the document, not the project's row as well.
+    ' frmMain.TextMenuAndRefresh.vb:52: 上移 on 材料出库单明细 moves the line of the document, not the project's row as well.
     <Fact>
     Public Sub MoveUpOnDocumentTabMovesOnlyTheDocumentLine()
         Dim main As frmMain = OpenMainWindow()
@@ -237,7 +237,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.27.vb:169 and 31.vb:147: the sheet's last line spells row 10's amount in capital
+    ' frmMain.RibbonAndEmbedding.vb:169 and Totals.vb:147: the sheet's last line spells row 10's amount in capital
     ' numerals, after 全 when row 8's formula has it (digits came out, and 全 was looked for in the
     ' result).
     <Fact>
@@ -255,7 +255,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.32.vb: 删除参数文件 deletes the chosen parameter file (My.Computer's DeleteFile threw
+    ' frmMain.ParameterFiles.vb: 删除参数文件 deletes the chosen parameter file (My.Computer's DeleteFile threw
     ' on a file under Mono); 恢复示例参数 makes the sample 參數範例 again from 範例檔 (it deleted 範例檔 first).
     <Fact>
     Public Sub ParameterFileIsDeletedAndTheSampleRestored()
@@ -274,7 +274,7 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
-    ' frmMain.15.vb:94-108: 打开文本 and 保存文本 act on the editor that had the focus (the codes
+    ' frmMain.TextFilesAndPictures.vb:94-108: 打开文本 and 保存文本 act on the editor that had the focus (the codes
     ' set and the codes tested differed, so both did nothing).
     <Fact>
     Public Sub TextMenuOpensAndSavesTheFocusedEditor()

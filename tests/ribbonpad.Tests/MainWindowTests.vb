@@ -65,7 +65,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.2.vb: selecting a branch of the code tree opens it.
+    ' frmMain.CategoryTree.vb: selecting a branch of the code tree opens it.
     <Fact>
     Public Sub SelectingCodeBranchExpandsIt()
         Dim main As frmMain = OpenMainWindow()
@@ -77,7 +77,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.4.vb: editing a cell of the project grid marks the sequences for regeneration.
+    ' frmMain.ProjectGridEdit.vb: editing a cell of the project grid marks the sequences for regeneration.
     <Fact>
     Public Sub EditingGridCellAsksToRegenerateSequences()
         Dim main As frmMain = OpenMainWindow()
@@ -90,7 +90,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.6.vb: entering the first row leaves only moving down.
+    ' frmMain.CurrentCell.vb: entering the first row leaves only moving down.
     <Fact>
     Public Sub EnteringFirstRowDisablesMoveUp()
         Dim main As frmMain = OpenMainWindow()
@@ -103,7 +103,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.7.vb: clicking a row shows its texts in the detail tabs.
+    ' frmMain.RecordDetails.vb: clicking a row shows its texts in the detail tabs.
     <Fact>
     Public Sub ClickingRowShowsItsTexts()
         Dim main As frmMain = OpenMainWindow()
@@ -117,7 +117,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.9.vb: copying rows needs an open project.
+    ' frmMain.RecalculateCheckCopy.vb: copying rows needs an open project.
     <Fact>
     Public Sub CopyingRowsWithoutProjectAlerts()
         Dim main As frmMain = OpenMainWindow()
@@ -127,7 +127,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.10.vb: deleting the selected row removes it from the project table.
+    ' frmMain.SubmitAndRowStyles.vb: deleting the selected row removes it from the project table.
     <Fact>
     Public Sub DeletingSelectedRowRemovesIt()
         Dim main As frmMain = OpenMainWindow()
@@ -141,7 +141,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.12.vb: moving a row down swaps it with the next one.
+    ' frmMain.RowCommands.vb: moving a row down swaps it with the next one.
     <Fact>
     Public Sub MovingRowDownSwapsItWithNext()
         Dim main As frmMain = OpenMainWindow()
@@ -155,7 +155,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.15.vb: editing the formula sheet clears its results and explains the sheet.
+    ' frmMain.TextFilesAndPictures.vb: editing the formula sheet clears its results and explains the sheet.
     <Fact>
     Public Sub EditingFormulaSheetClearsResults()
         Dim main As frmMain = OpenMainWindow()
@@ -167,7 +167,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.19.vb: with a project open, selecting a chapter group opens it.
+    ' frmMain.ChapterTree.vb: with a project open, selecting a chapter group opens it.
     <Fact>
     Public Sub SelectingChapterGroupExpandsIt()
         Dim main As frmMain = OpenMainWindow()
@@ -178,7 +178,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.19.vb: the 'Target Capaian Investasi' leaf lists the project's permit types under it
+    ' frmMain.ChapterTree.vb: the 'Target Capaian Investasi' leaf lists the project's permit types under it
     ' (it read a column that its query lacks), and a permit type, whose parent has no query, loads
     ' nothing (it ran an empty query).
     <Fact>
@@ -196,7 +196,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.33.vb: with 加盟商 filled, every node of the 人员 tree but the three hidden or
+    ' frmMain.FranchiseTree.vb: with 加盟商 filled, every node of the 人员 tree but the three hidden or
     ' project-bound ones is taken by its handler; 资产处置 lists its records by month from 1, and
     ' the totals leave the list as it is.
     <Fact>
@@ -215,7 +215,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.20.vb: ticking a category's quantity box puts its line on that category's sheet.
+    ' frmMain.FormulaSheetClick.vb: ticking a category's quantity box puts its line on that category's sheet.
     <Fact>
     Public Sub TickingQuantityBoxAddsSheetLine()
         Dim main As frmMain = OpenMainWindow()
@@ -232,7 +232,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.21.vb: selecting the outline's root opens it.
+    ' frmMain.FormulaSheets.vb: selecting the outline's root opens it.
     <Fact>
     Public Sub SelectingOutlineRootExpandsIt()
         Dim main As frmMain = OpenMainWindow()
@@ -242,7 +242,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.22.vb: the picture's menu clears the template picture.
+    ' frmMain.ModulePictureAndBranches.vb: the picture's menu clears the template picture.
     <Fact>
     Public Sub ClearingTemplatePictureEmptiesIt()
         Dim main As frmMain = OpenMainWindow()
@@ -252,7 +252,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.23.vb: the detail button shows the hidden detail rows of the category grid.
+    ' frmMain.ReportFiles.vb: the detail button shows the hidden detail rows of the category grid.
     <Fact>
     Public Sub DetailButtonShowsDetailRows()
         Dim main As frmMain = OpenMainWindow()
@@ -264,7 +264,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.23.vb: a second click of the detail button hides the detail rows again.
+    ' frmMain.ReportFiles.vb: a second click of the detail button hides the detail rows again.
     <Fact>
     Public Sub DetailButtonHidesDetailRowsAgain()
         Dim main As frmMain = OpenMainWindow()
@@ -277,7 +277,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.24.vb: on the 检验结果 page the first-row button goes to the first row.
+    ' frmMain.RowToolbar.vb: on the 检验结果 page the first-row button goes to the first row.
     <Fact>
     Public Sub FirstRowButtonGoesToFirstRow()
         Dim main As frmMain = OpenMainWindow()
@@ -289,7 +289,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.25.vb: 退出 closes the window.
+    ' frmMain.MarksAndPages.vb: 退出 closes the window.
     <Fact>
     Public Sub ExitClosesWindow()
         Dim main As frmMain = OpenMainWindow()
@@ -298,7 +298,7 @@ Public Class MainWindowTests
         Assert.True(main.IsDisposed OrElse Not main.Visible)
     End Sub
 
-    ' frmMain.26.vb: moving a row up swaps it with the one above.
+    ' frmMain.TextMenuAndRefresh.vb: moving a row up swaps it with the one above.
     <Fact>
     Public Sub MovingRowUpSwapsItWithPrevious()
         Dim main As frmMain = OpenMainWindow()
@@ -311,7 +311,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.27.vb: unticking 明细栏 folds the row details away.
+    ' frmMain.RibbonAndEmbedding.vb: unticking 明细栏 folds the row details away.
     <Fact>
     Public Sub UntickingDetailsHidesThem()
         Dim main As frmMain = OpenMainWindow()
@@ -321,7 +321,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.29.vb: choosing a report in the tree shows it in the viewer.
+    ' frmMain.ReportTree.vb: choosing a report in the tree shows it in the viewer.
     <Fact>
     Public Sub ChoosingReportShowsIt()
         Dim main As frmMain = OpenMainWindow()
@@ -333,7 +333,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.30.vb: a 乙供 shortcut, first after the start, selects its report and shows the report
+    ' frmMain.ReportData.vb: a 乙供 shortcut, first after the start, selects its report and shows the report
     ' page, and the program goes on.
     <Fact>
     Public Sub SupplyShortcutShowsItsReport()
@@ -347,7 +347,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.26.vb: the ribbon's 剪切, clicked after its 编辑 tab, cuts the selection of the focused
+    ' frmMain.TextMenuAndRefresh.vb: the ribbon's 剪切, clicked after its 编辑 tab, cuts the selection of the focused
     ' 备注 box (neither tab nor button takes the focus); the box's menu 粘贴 puts it back (Mono's
     ' paste adds a line end).
     <Fact>
@@ -386,7 +386,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.31.vb: 保存为模板 asks where to save the formula sheet.
+    ' frmMain.Totals.vb: 保存为模板 asks where to save the formula sheet.
     <Fact>
     Public Sub SavingTemplateAsksForFile()
         Dim main As frmMain = OpenMainWindow()
@@ -397,7 +397,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.32.vb: 收起表头 folds the project header to its first line.
+    ' frmMain.ParameterFiles.vb: 收起表头 folds the project header to its first line.
     <Fact>
     Public Sub CollapsingHeaderFoldsIt()
         Dim main As frmMain = OpenMainWindow()
@@ -406,7 +406,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.33.vb: double-clicking a group header hides its rows.
+    ' frmMain.FranchiseTree.vb: double-clicking a group header hides its rows.
     <Fact>
     Public Sub DoubleClickingGroupHeaderHidesItsRows()
         Dim main As frmMain = OpenMainWindow()
@@ -418,7 +418,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.33.vb: double-clicking a group header that is the grid's last row leaves the rows as they are.
+    ' frmMain.FranchiseTree.vb: double-clicking a group header that is the grid's last row leaves the rows as they are.
     <Fact>
     Public Sub DoubleClickingLastRowHeaderChangesNothing()
         Dim main As frmMain = OpenMainWindow()
@@ -429,7 +429,7 @@ Public Class MainWindowTests
         main.Close()
     End Sub
 
-    ' frmMain.36.vb: 构件库 opens the component catalogue.
+    ' frmMain.OpenCommands.vb: 构件库 opens the component catalogue.
     <Fact>
     Public Sub ComponentButtonOpensCatalogue()
         Dim main As frmMain = OpenMainWindow()

@@ -13,7 +13,7 @@ Public Class MembersTests
     ''' project file is) in a folder of their own, the first one open. Every way to open or create a
     ''' project first resets the workspace (chushihua), and that reset starts by copying between two
     ''' hidden paths, so here the project is put in place by the lines that an open ends with
-    ''' (frmMain.14.vb): the grid bound to a copy of gclys, the file named in LabelItem6.
+    ''' (frmMain.OpenProject.vb): the grid bound to a copy of gclys, the file named in LabelItem6.
     ''' </summary>
     Private Shared Function OpenProject() As frmMain
         Dim main As frmMain = OpenMainWindow()

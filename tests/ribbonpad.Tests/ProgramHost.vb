@@ -42,7 +42,7 @@ Friend Module ProgramHost
     End Function
 
     ''' <summary>
-    ''' The project grid as opening a project leaves it (frmMain.14.vb): bound to the given table, the
+    ''' The project grid as opening a project leaves it (frmMain.OpenProject.vb): bound to the given table, the
     ''' project table (biao), with the given file named as the open project (LabelItem6).
     ''' </summary>
     Friend Sub BindProject(ByVal main As ribbonpad.frmMain, ByVal project As String, ByVal table As DataTable)

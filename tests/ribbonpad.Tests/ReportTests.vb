@@ -2,7 +2,7 @@ Imports DevComponents.DotNetBar
 Imports ribbonpad
 
 ''' <summary>
-''' The reports (frmMain.27, 29, 30): the report data loaded from the open project's database and
+''' The reports (frmMain.RibbonAndEmbedding, ReportTree, ReportData): the report data loaded from the open project's database and
 ''' the report that a node of the report tree or a ribbon shortcut shows in the viewer.
 ''' </summary>
 Public Class ReportTests

@@ -1,2 +1,2 @@
--- The stored pictures (frmMain.15.vb), one per xianguan.
+-- The stored pictures (frmMain.TextFilesAndPictures.vb), one per xianguan.
 CREATE TABLE init_select (xianguan TEXT, picture BLOB);

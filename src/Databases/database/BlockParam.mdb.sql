@@ -1,4 +1,4 @@
--- Pipe block parameters (frmMain.34.vb LoadPrimaryRows): Billparam lists the elements in LyOrder; BendParam holds the bends of each element (BLOCK = ELEMENT) in BlockOrder.
+-- Pipe block parameters (frmMain.PriceLists.vb LoadPrimaryRows): Billparam lists the elements in LyOrder; BendParam holds the bends of each element (BLOCK = ELEMENT) in BlockOrder.
 CREATE TABLE Billparam (ELEMENT TEXT, TYPE TEXT, NO TEXT, NAME TEXT, "FOR/TYPE" TEXT, INNERDIAMETER REAL, PIPEANGLE REAL, BENDANGLE REAL, MATERIAL TEXT, DdlUnit TEXT, EnglishBendAngle TEXT, LyOrder INTEGER);
 INSERT INTO Billparam VALUES ('P1', 'PIPE', '1', 'MAIN LINE', 'A', 100, 0, 90, 'STEEL', 'mm', '90', 1), ('P2', 'PIPE', '2', 'BRANCH LINE', 'B', 50, 0, 45, 'STEEL', 'mm', '45', 2);
 CREATE TABLE BendParam (BLOCK TEXT, MODEL TEXT, PIPENAME TEXT, ABBR TEXT, DIM REAL, ANGLE REAL, BENDR REAL, SPACE REAL, GAP REAL, AMOUNT INTEGER, BlockOrder INTEGER);

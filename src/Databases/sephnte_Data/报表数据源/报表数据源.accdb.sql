@@ -1,4 +1,4 @@
--- 报表数据源.accdb: the report data source template (frmMain.30.vb GenerateReport copies it to the
+-- 报表数据源.accdb: the report data source template (frmMain.ReportData.vb GenerateReport copies it to the
 -- project's data source path, LabelItem6): empty, with the tables that the four report loaders fill
 -- (LoadBaseTables .. LoadWorkerTables), their columns as in data.mdb.
 CREATE TABLE gclys (序号 TEXT, 编号 TEXT, 名称 TEXT, 系数 TEXT, 计算式 TEXT, 数量 TEXT, 单价 TEXT, 合价 TEXT, 封装 TEXT, 包号 TEXT, 附注 TEXT, 标记 TEXT, GUID TEXT PRIMARY KEY, 说明 TEXT, 单位 TEXT, 状态 TEXT, 描述 TEXT, 数控量 TEXT, 规格 TEXT, 件数 TEXT, 备注 TEXT, 扩展1 TEXT, 扩展2 TEXT);

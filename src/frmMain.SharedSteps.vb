@@ -10,7 +10,7 @@ Imports Microsoft.Reporting.WinForms
 Partial Public Class frmMain
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
 
-    ''' <summary>When True, a formula line added from the component sheet keeps its labelled formula (frmMain.13.vb).</summary>
+    ''' <summary>When True, a formula line added from the component sheet keeps its labelled formula (frmMain.FormulaLines.vb).</summary>
     Public goujianshifou As Boolean
     ''' <summary>The undo snapshot: a copy of the project table as it stood after the last edit.</summary>
     Public chexiao_biao As DataTable
