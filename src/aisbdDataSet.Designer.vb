@@ -4,7 +4,7 @@ Option Explicit On
 ''' <summary>
 ''' The typed DataSet of the project's working database, data.mdb in the program's folder
 ''' (setting aisbdConnectionString): the project grid table gclys and the tables that the reports
-''' show, in the order of the TableAdapterManager. Its table adapters are in aisbdDataSet.2.Designer.vb.
+''' show, in the order of the TableAdapterManager. Its table adapters are in aisbdDataSet.TableAdapters.Designer.vb.
 ''' </summary>
 <Global.System.ComponentModel.DesignerCategoryAttribute("code"), Global.System.ComponentModel.ToolboxItem(True)>
 Partial Public Class aisbdDataSet
