@@ -24,16 +24,20 @@ Partial Public Class Form3构件
         Dim conn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & Application.StartupPath & "\ribbonaccess.mdb")
         conn.Open()
 
-        Dim sql10 As String = "update 构件目录信息表 set 目录=?"
+        ' Only the edited node's rows take the new directory: its catalogue row (编号, the key
+        ' that ReloadTree gives the root nodes) and its node row (ID).
+        Dim sql10 As String = "update 构件目录信息表 set 目录=? where 编号=?"
         Dim cmd10 As New OleDbCommand(sql10, conn)
         cmd10.Parameters.AddWithValue("目录", TextBox2.Text)
+        cmd10.Parameters.AddWithValue("编号", TextBox2.Text)
         cmd10.ExecuteNonQuery()
         cmd10.Dispose()
 
 
-        Dim sql11 As String = "update 构件节点信息表 set 目录=?"
+        Dim sql11 As String = "update 构件节点信息表 set 目录=? where ID=?"
         Dim cmd11 As New OleDbCommand(sql11, conn)
         cmd11.Parameters.AddWithValue("目录", TextBox2.Text)
+        cmd11.Parameters.AddWithValue("ID", TextBox2.Text)
         cmd11.ExecuteNonQuery()
         cmd11.Dispose()
 
@@ -69,12 +73,14 @@ Partial Public Class Form3构件
         cmd.Dispose()
 
         ' Runs only when both keys have been captured. TextBox5 (filled by CaptureSecondKey) goes
-        ' to 原目录ID and TextBox4 (filled by CaptureFirstKey) goes to 转换名称.
+        ' to 原目录ID and TextBox4 (filled by CaptureFirstKey) goes to 转换名称, both on the edited
+        ' node's catalogue row.
         If TextBox4.Text <> "" And TextBox5.Text <> "" Then
-            Dim sql As String = "update 构件目录信息表 set 原目录ID=?,转换名称=?"
+            Dim sql As String = "update 构件目录信息表 set 原目录ID=?,转换名称=? where 编号=?"
             Dim cmd0 As New OleDbCommand(sql, conn)
             cmd0.Parameters.AddWithValue("原目录ID", TextBox5.Text.ToString)
             cmd0.Parameters.AddWithValue("转换名称", TextBox4.Text.ToString)
+            cmd0.Parameters.AddWithValue("编号", TextBox2.Text)
             cmd0.ExecuteNonQuery()
             cmd0.Dispose()
         End If

@@ -199,6 +199,20 @@ Public Class Form3Tests
         Assert.Equal("3", Scalar("ribbonaccess.mdb", "select ID1 from 构件节点信息表 where ID=?", "矩形柱"))
         Assert.Equal("2", Scalar("ribbonaccess.mdb", "select ID from 构件节点信息表 where ID1=?", "2"))
         Assert.Equal("4", Scalar("ribbonaccess.mdb", "select name from 构件节点信息表 where ID1=?", "5"))
+        ' The other catalogue's and the other nodes' directories stay as they were.
+        Assert.Equal("4", Scalar("ribbonaccess.mdb", "select 目录 from 构件目录信息表 where 编号=?", "4"))
+        Assert.Equal("4", Scalar("ribbonaccess.mdb", "select 目录 from 构件节点信息表 where ID=?", "5"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Catalogue_LeafWithoutPicture_StillShowsItsFormulasAndParameters()
+        Dim f = OpenCatalogueOnBeam()
+        Query("db.mdb", "update jjcategory set imagedata=NULL where ID=3")
+        f.TreeView1.SelectedNode = f.TreeView1.Nodes("1").Nodes("3")
+        Assert.Null(f.PictureBox2.Image)
+        Assert.Equal("b×h×H", f.DataGridViewX1.Rows(0).Cells(1).Value)
+        Assert.Equal("0.5", f.DataGridViewX3.Rows(0).Cells(2).Value)
         f.Close()
     End Sub
 
