@@ -99,6 +99,9 @@ Partial Public Class Form3构件
         myOleDbDataReader = myOleDbCommand_jjcategory.ExecuteReader()
         Try
             While myOleDbDataReader.Read()
+                ' A component without a picture (a Null imagedata, as a new node has) leaves the
+                ' box empty, and the grids are still loaded after this.
+                If IsDBNull(myOleDbDataReader(0)) Then Continue While
                 Dim bytes As Byte() = myOleDbDataReader(0)
                 ' The stream stays open because Image.FromStream needs it for the lifetime of the
                 ' image. If several rows come back, the last one is shown.
@@ -127,6 +130,7 @@ Partial Public Class Form3构件
         myOleDbDataReader = myOleDbCommand_jjcategory.ExecuteReader()
         Try
             While myOleDbDataReader.Read()
+                If IsDBNull(myOleDbDataReader(0)) Then Continue While
                 Dim bytes As Byte() = myOleDbDataReader(0)
                 Dim ms As New MemoryStream(bytes)
                 PictureBox2.Image = Image.FromStream(ms)
