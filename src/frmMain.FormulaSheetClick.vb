@@ -328,9 +328,11 @@ Partial Public Class frmMain
                             If barm.Cells(1).Value = DataGridViewX6.CurrentRow.Cells(3).Value Then grid.Rows.RemoveAt(barm.Index)
                         Next
                     Case 0
-                        ' Unticking a top-level row empties the whole sheet for its category,
-                        ' including rows that came from other top-level rows.
-                        grid.Rows.Clear()
+                        ' Unticking a top-level row removes its own sheet row; rows that came from
+                        ' other top-level rows stay.
+                        For Each barm As DataGridViewRow In New ArrayList(CType(grid.Rows, ICollection))
+                            If barm.Cells(11).Value = qufenfufu Then grid.Rows.RemoveAt(barm.Index)
+                        Next
 
                 End Select
             Else

@@ -234,7 +234,7 @@ Partial Public Class frmMain
                 If Mid(filec, 1, 1) = "A" Then
                     temproot = "A"
                 ElseIf Mid(filec, 1, 1) = "B" Then
-                    temproot = Application.StartupPath & "MMS"
+                    temproot = Application.StartupPath & "\MMS\"
                 Else
                     DataGridViewX4.Rows.Clear()
                     DataGridViewX5.Rows.Clear()

@@ -73,6 +73,29 @@ Public Class FrmMainSlipTests
         main.Close()
     End Sub
 
+    ' frmMain.RecordDetails.vb:237: a row stored at a B location (column 16 "[B01-[備註/…") reads its
+    ' remark from PictureBase.accdb in the program's MMS folder (the path lacked both "\").
+    <Fact>
+    Public Sub ClickingLocationOfBStoreShowsItsRemark()
+        Dim main As frmMain = OpenMainWindow()
+        Dim store As String = Path.Combine(Application.StartupPath, "MMS", "PictureBase.accdb")
+        Directory.CreateDirectory(Path.GetDirectoryName(store))
+        File.WriteAllBytes(store, New Byte() {})
+        Query(store, "create table [Table] (名稱 text, 編號 text, 備註 text)")
+        Query(store, "insert into [Table] values ('01', '01', '防潮')")
+        Query(store, "create table Img (圖 blob, 編號 text)")
+        Query(store, "create table FileObject (位置 text, 狀態 text, 格位 text)")
+        Dim cells(16) As Object
+        cells(0) = "1" : cells(1) = "支架" : cells(2) = "STD-001" : cells(4) = "件" : cells(16) = "[B01-[備註/xxxxx3"
+        OpenRows(main, WorkingDatabase, cells)
+        main.DataGridViewX2.CurrentCell = main.DataGridViewX2.Rows(0).Cells(2)
+        DialogsShownBy(Sub() Raise(main.DataGridViewX2, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(2, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))))
+        Assert.Equal("B01", main.Label7.Text)
+        Assert.Equal({"備註", "防潮"}, {main.DataGridViewX4.Rows(0).Cells(1).Value, main.DataGridViewX4.Rows(0).Cells(2).Value})
+        Assert.Equal(3D, main.NumericUpDown6.Value)
+        main.Close()
+    End Sub
+
     ' frmMain.RecalculateCheckCopy.vb/RowCommands.vb: rows copied (复制) are pasted by 粘贴 (ntyesorno was never set, so every
     ' paste said "未检测到可粘贴内容").
     <Fact>
@@ -171,6 +194,17 @@ Public Class FrmMainSlipTests
                 Assert.Equal([step](1), String.Join(" ", Column(sheet, 11)))
             Next
         Next
+        ' Unticking one unit's property box takes only that unit's line off the sheet.
+        main.DataGridViewX6.Rows.Clear()
+        For Each code As String In {"1", "2"}
+            Dim cells(25) As Object
+            cells(0) = code : cells(1) = False : cells(2) = False : cells(3) = "管" & code : cells(13) = "100" : cells(20) = "管道"
+            main.DataGridViewX6.Rows.Add(cells)
+        Next
+        For Each row As Integer In {0, 1, 0}
+            ClickCell(main.DataGridViewX6, 2, row)
+        Next
+        Assert.Equal("2", String.Join(" ", Column(main.DataGridViewX11, 11)))
         main.Close()
     End Sub
 
