@@ -33,7 +33,7 @@ Partial Public Class frmMain
 
                 ReloadReportData()
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             Finally
                 Frmwait.Close()
             End Try
@@ -58,9 +58,9 @@ Partial Public Class frmMain
             ReloadReportData()
             Frmwait.Close()
             Me.ReportViewer58.Reset()
-            Me.ReportViewer58.LocalReport.DataSources.Add(New ReportDataSource("DataSet2", AisbdDataSet.gcxx))
+            Me.ReportViewer58.LocalReport.DataSources.Add(New ReportDataSource("DataSet1", AisbdDataSet.gcxx))
             Me.ReportViewer58.LocalReport.ReportEmbeddedResource = "ribbonpad.surface_Report.rdlc"
-            Me.ReportViewer58.LocalReport.DataSources.Add(New ReportDataSource("DataSet1", AisbdDataSet.gsxx))
+            Me.ReportViewer58.LocalReport.DataSources.Add(New ReportDataSource("DataSet2", AisbdDataSet.gsxx))
             Me.ReportViewer58.ZoomPercent = 100
             Me.ReportViewer58.ZoomMode = ZoomMode.Percent
             Me.ReportViewer58.RefreshReport()

@@ -89,7 +89,15 @@ Public Class ReportTests
         AnswerNextDialog(DialogResult.OK)
         main.ButtonItem9.PerformClick()
         Assert.Equal("ribbonpad.surface_Report.rdlc", main.ReportViewer58.LocalReport.ReportEmbeddedResource)
-        Assert.Equal({"直接费", "管理费", "合计"}, Shown(main, "DataSet1", "费用名称"))
+        ' The project (gcxx) is DataSet1 and the costs (gsxx) DataSet2, as for a new project.
+        Assert.Contains("示例工程", Shown(main, "DataSet1", "工程名称"))
+        Assert.Equal({"直接费", "管理费", "合计"}, Shown(main, "DataSet2", "费用名称"))
+        ' A new project whose data can't be prepared (the surface.rpt template is missing) shows the error.
+        main.LabelItem7.Text = "新工程"
+        main.LabelItem6.Text = IO.Path.Combine(IO.Path.GetTempPath(), "新工程.mdb")
+        Dim messages As List(Of String) = DialogsShownBy(Sub() main.ButtonItem9.PerformClick())
+        ' The question, then the error's message box (each answered with its OK button).
+        Assert.Equal(2, messages.Where(Function(text) text = "OK").Count())
         main.Close()
     End Sub
 
