@@ -86,9 +86,11 @@ Partial Public Class Form1
                 Case "定额库前台显示排序"
                     Dim yh As Integer
                     Dim yl As Integer
-                    Dim pcmz = DataGridViewX2.CurrentCellAddress
-                    yl = pcmz.X
-                    yh = pcmz.Y
+                    ' yl and yh are the block's last selected column and row, its bottom-right
+                    ' corner, whichever way the block was dragged.
+                    Dim pcmz = DataGridViewX2.SelectedCells.Cast(Of DataGridViewCell)()
+                    yl = pcmz.Max(Function(c) c.ColumnIndex)
+                    yh = pcmz.Max(Function(c) c.RowIndex)
                     Dim a As Integer = 0
                     ' The buffer and counts are reset before measuring, so an earlier cut does not
                     ' linger if this one stops early.
@@ -97,8 +99,8 @@ Partial Public Class Form1
                     SelectedColumnCount = 0
                     '设置剪要的数组大小
                     For c = 0 To yl
-                        ' Only the unbroken run of selected cells that ends at the current cell
-                        ' counts, and only in the current row. The selection is assumed to be a
+                        ' Only the unbroken run of selected cells that ends at that corner
+                        ' counts, and only in its row. The selection is assumed to be a
                         ' rectangle.
                         If DataGridViewX2.Rows(yh).Cells(yl - a).Selected = True Then
                             SelectedColumnCount = SelectedColumnCount + 1
@@ -108,7 +110,7 @@ Partial Public Class Form1
                         a = a + 1
                     Next
                     ' Assigning the Double quotient to an Integer rounds it. A rectangular block
-                    ' divides exactly: 12 selected cells over 3 columns gives 4 rows. The current
+                    ' divides exactly: 12 selected cells over 3 columns gives 4 rows. The corner
                     ' cell must itself be selected, or SelectedColumnCount stays 0 and this
                     ' divides by zero.
                     fzhang = DataGridViewX2.SelectedCells.Count / SelectedColumnCount
@@ -118,8 +120,8 @@ Partial Public Class Form1
                     For huz = 0 To fzhang - 1
                         For liez = 0 To SelectedColumnCount - 1
 
-                            ' The current cell is taken as the bottom-right corner of the block.
-                            ' With the current cell at row 5, column 4, and 4 rows by 3 columns
+                            ' (yh, yl) is the bottom-right corner of the block.
+                            ' With the corner at row 5, column 4, and 4 rows by 3 columns
                             ' selected, rows 2 to 5 and columns 2 to 4 land in buffer cells (0..3,
                             ' 0..2).
                             fuzhi_shuzu_dangyuange(huz, liez) = DataGridViewX2.Rows(yh - fzhang + 1 + huz).Cells(yl - SelectedColumnCount + 1 + liez).Value & ""
@@ -128,9 +130,9 @@ Partial Public Class Form1
                 Case "定额前台显示顺序管理"
                     Dim yh As Integer
                     Dim yl As Integer
-                    Dim pcmz = DataGridViewX1.CurrentCellAddress
-                    yl = pcmz.X
-                    yh = pcmz.Y
+                    Dim pcmz = DataGridViewX1.SelectedCells.Cast(Of DataGridViewCell)()
+                    yl = pcmz.Max(Function(c) c.ColumnIndex)
+                    yh = pcmz.Max(Function(c) c.RowIndex)
                     Dim a As Integer = 0
                     ReDim fuzhi_shuzu_dangyuange(0, 0)
                     fzhang = 0
@@ -158,9 +160,9 @@ Partial Public Class Form1
                 Case "人工目录管理"
                     Dim yh As Integer
                     Dim yl As Integer
-                    Dim pcmz = DataGridViewX4.CurrentCellAddress
-                    yl = pcmz.X
-                    yh = pcmz.Y
+                    Dim pcmz = DataGridViewX4.SelectedCells.Cast(Of DataGridViewCell)()
+                    yl = pcmz.Max(Function(c) c.ColumnIndex)
+                    yh = pcmz.Max(Function(c) c.RowIndex)
                     Dim a As Integer = 0
                     ReDim fuzhi_shuzu_dangyuange(0, 0)
                     fzhang = 0
@@ -185,9 +187,9 @@ Partial Public Class Form1
                 Case "主材目录管理"
                     Dim yh As Integer
                     Dim yl As Integer
-                    Dim pcmz = DataGridViewX5.CurrentCellAddress
-                    yl = pcmz.X
-                    yh = pcmz.Y
+                    Dim pcmz = DataGridViewX5.SelectedCells.Cast(Of DataGridViewCell)()
+                    yl = pcmz.Max(Function(c) c.ColumnIndex)
+                    yh = pcmz.Max(Function(c) c.RowIndex)
                     Dim a As Integer = 0
                     ReDim fuzhi_shuzu_dangyuange(0, 0)
                     fzhang = 0
@@ -212,9 +214,9 @@ Partial Public Class Form1
                 Case "辅材目录管理"
                     Dim yh As Integer
                     Dim yl As Integer
-                    Dim pcmz = DataGridViewX6.CurrentCellAddress
-                    yl = pcmz.X
-                    yh = pcmz.Y
+                    Dim pcmz = DataGridViewX6.SelectedCells.Cast(Of DataGridViewCell)()
+                    yl = pcmz.Max(Function(c) c.ColumnIndex)
+                    yh = pcmz.Max(Function(c) c.RowIndex)
                     Dim a As Integer = 0
                     ReDim fuzhi_shuzu_dangyuange(0, 0)
                     fzhang = 0
@@ -240,9 +242,9 @@ Partial Public Class Form1
                 Case "机械目录管理"
                     Dim yh As Integer
                     Dim yl As Integer
-                    Dim pcmz = DataGridViewX7.CurrentCellAddress
-                    yl = pcmz.X
-                    yh = pcmz.Y
+                    Dim pcmz = DataGridViewX7.SelectedCells.Cast(Of DataGridViewCell)()
+                    yl = pcmz.Max(Function(c) c.ColumnIndex)
+                    yh = pcmz.Max(Function(c) c.RowIndex)
                     Dim a As Integer = 0
                     ReDim fuzhi_shuzu_dangyuange(0, 0)
                     fzhang = 0
