@@ -196,7 +196,7 @@ Partial Public Class Form1
 
     ''' <summary>
     ''' Pastes the copied block with its top-left corner at the current cell. Columns past each
-    ''' grid's limit are dropped. Rows are not checked, so the grid needs at least sy + fzhang rows.
+    ''' grid's limit and rows past its last row are dropped; with no current cell nothing is pasted.
     ''' </summary>
     Private Sub PasteArrayIntoGrid(sender As Object, e As EventArgs) Handles 粘贴ToolStripMenuItem.Click
         ' Does nothing when entry 2052 is blocked.
@@ -209,7 +209,7 @@ Partial Public Class Form1
             Dim sx As Integer
             Dim sy As Integer
             ' X is the column and Y the row of the current cell. With no current cell, both are
-            ' -1, so a current cell must exist before pasting.
+            ' -1, and the loop below writes nothing.
             sx = Me.DataGridViewX2.CurrentCellAddress.X
             sy = Me.DataGridViewX2.CurrentCellAddress.Y
 
@@ -220,7 +220,7 @@ Partial Public Class Form1
                 For i2 As Integer = 0 To SelectedColumnCount - 1 Step 1
 
                     '超出不添加
-                    If (sx + i2 > 2) Then Continue For
+                    If (sx + i2 > 2 Or sy < 0 Or sy + i1 >= Me.DataGridViewX2.RowCount) Then Continue For
 
                     Me.DataGridViewX2.Rows(sy + i1).Cells(sx + i2).Value = fuzhi_shuzu_dangyuange(i1, i2)
 
@@ -241,7 +241,7 @@ Partial Public Class Form1
                 For i2 As Integer = 0 To SelectedColumnCount - 1 Step 1
 
                     '超出不添加
-                    If (sx + i2 > 2) Then Continue For
+                    If (sx + i2 > 2 Or sy < 0 Or sy + i1 >= Me.DataGridViewX1.RowCount) Then Continue For
                     Me.DataGridViewX1.Rows(sy + i1).Cells(sx + i2).Value = fuzhi_shuzu_dangyuange(i1, i2)
 
                 Next
@@ -266,7 +266,7 @@ Partial Public Class Form1
                 For i2 As Integer = 0 To SelectedColumnCount - 1 Step 1
 
                     '超出不添加
-                    If (sx + i2 > 7) Then Continue For
+                    If (sx + i2 > 7 Or sy < 0 Or sy + i1 >= Me.DataGridViewX4.RowCount) Then Continue For
                     Me.DataGridViewX4.Rows(sy + i1).Cells(sx + i2).Value = fuzhi_shuzu_dangyuange(i1, i2)
 
                 Next
@@ -288,7 +288,7 @@ Partial Public Class Form1
                 For i2 As Integer = 0 To SelectedColumnCount - 1 Step 1
 
                     '超出不添加
-                    If (sx + i2 > 13) Then Continue For
+                    If (sx + i2 > 13 Or sy < 0 Or sy + i1 >= Me.DataGridViewX5.RowCount) Then Continue For
                     Me.DataGridViewX5.Rows(sy + i1).Cells(sx + i2).Value = fuzhi_shuzu_dangyuange(i1, i2)
 
                 Next
@@ -309,7 +309,7 @@ Partial Public Class Form1
                 For i2 As Integer = 0 To SelectedColumnCount - 1 Step 1
 
                     '超出不添加
-                    If (sx + i2 > 13) Then Continue For
+                    If (sx + i2 > 13 Or sy < 0 Or sy + i1 >= Me.DataGridViewX6.RowCount) Then Continue For
                     Me.DataGridViewX6.Rows(sy + i1).Cells(sx + i2).Value = fuzhi_shuzu_dangyuange(i1, i2)
 
                 Next
@@ -331,7 +331,7 @@ Partial Public Class Form1
                 For i2 As Integer = 0 To SelectedColumnCount - 1 Step 1
 
                     '超出不添加
-                    If (sx + i2 > 6) Then Continue For
+                    If (sx + i2 > 6 Or sy < 0 Or sy + i1 >= Me.DataGridViewX7.RowCount) Then Continue For
                     Me.DataGridViewX7.Rows(sy + i1).Cells(sx + i2).Value = fuzhi_shuzu_dangyuange(i1, i2)
 
                 Next

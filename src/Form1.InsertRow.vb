@@ -158,15 +158,18 @@ Partial Public Class Form1
                 Next
 
             ElseIf tabid = ProtectionHost.StringTable.GetString(461930) Then
-                ' This branch has no Try. A failure here reaches the caller and skips the
-                ' renumbering below.
-                Dim da15 As DataRow = CType(CallByName(SourceX7, ProtectionHost.StringTable.GetString(461940), CallType.Get), DataRow)
+                Try
+                    Dim da15 As DataRow = CType(CallByName(SourceX7, ProtectionHost.StringTable.GetString(461940), CallType.Get), DataRow)
 
-                da15(7) = System.Guid.NewGuid.ToString
-                CallByName(CallByName(SourceX7, ProtectionHost.StringTable.GetString(461956), CallType.Get), ProtectionHost.StringTable.GetString(461968), CallType.Method, _
-                    da15, _
-                    CInt(CallByName(CallByName(SourceX7, ProtectionHost.StringTable.GetString(461988), CallType.Get), ProtectionHost.StringTable.GetString(462000), CallType.Get, _
-                        CallByName(SourceX7, ProtectionHost.StringTable.GetString(462018), CallType.Get, DataGridViewX7.Rows(DataGridViewX7.CurrentCell.RowIndex).Cells(7).Value)) + 1))
+                    da15(7) = System.Guid.NewGuid.ToString
+                    CallByName(CallByName(SourceX7, ProtectionHost.StringTable.GetString(461956), CallType.Get), ProtectionHost.StringTable.GetString(461968), CallType.Method, _
+                        da15, _
+                        CInt(CallByName(CallByName(SourceX7, ProtectionHost.StringTable.GetString(461988), CallType.Get), ProtectionHost.StringTable.GetString(462000), CallType.Get, _
+                            CallByName(SourceX7, ProtectionHost.StringTable.GetString(462018), CallType.Get, DataGridViewX7.Rows(DataGridViewX7.CurrentCell.RowIndex).Cells(7).Value)) + 1))
+                Catch ex As Exception
+                    MessageBox.Show(ex.Message)
+
+                End Try
 
                 Dim xiaobhh As Integer = DataGridViewX7.Rows.Count
 

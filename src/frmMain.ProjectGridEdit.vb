@@ -37,7 +37,7 @@ Partial Public Class frmMain
             SaveFileDialog2.InitialDirectory = Application.StartupPath & "\样式\序列录入"
             SaveFileDialog2.DefaultExt = "catx"
             SaveFileDialog2.Filter = "序列录入方案(*.catx)|*.catx|所有文件(*.*)|*.*"
-            SaveFileDialog2.ShowDialog()
+            If SaveFileDialog2.ShowDialog() <> DialogResult.OK Then Exit Sub
         End If
         Dim myconnect As New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Persist Security Info=False;Data Source=" & fileName & "db.accdb")
         myconnect.Open()
