@@ -98,8 +98,9 @@ Partial Public Class frmMain
                     newrow.Item(18) = CopyArray(18, i)
 
                     ' Each copied row is inserted at h + 1, directly below the current row, so
-                    ' later rows push earlier ones down and the block ends up reversed; copying A,
-                    ' B gives current row, B, A.
+                    ' later rows push earlier ones down and they end up in the reverse of
+                    ' CopyArray's order; the copy fills CopyArray from SelectedRows, last selected
+                    ' first, so rows selected top-down keep their grid order.
                     biao.Rows.InsertAt(newrow, h + 1)
                 Next
                 NumberGridRows()
