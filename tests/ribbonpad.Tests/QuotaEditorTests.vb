@@ -92,24 +92,19 @@ Public Class QuotaEditorTests
         Dim editor As Form1 = OpenQuotaEditor()
         ShowTab(editor, editor.TabItem5)
         Dim grid = editor.DataGridViewX5
-        grid.CurrentCell = grid.Rows(1).Cells(2)
-        grid.ClearSelection()
-        For Each address In {New Point(1, 0), New Point(2, 0), New Point(1, 1), New Point(2, 1)}
-            grid.Rows(address.Y).Cells(address.X).Selected = True
+        ' The block as dragged from its bottom-right corner, then from its top-left: the current
+        ' cell stays where the drag began.
+        For Each corner In {New Point(2, 1), New Point(1, 0)}
+            grid.CurrentCell = grid.Rows(corner.Y).Cells(corner.X)
+            grid.ClearSelection()
+            For Each address In {New Point(1, 0), New Point(2, 0), New Point(1, 1), New Point(2, 1)}
+                grid.Rows(address.Y).Cells(address.X).Selected = True
+            Next
+            editor.btncj.PerformClick()
+            Assert.Equal({2, 2}, {editor.fzhang, editor.SelectedColumnCount})
+            Assert.Equal({"水泥", "t", "中砂", "m3"}, {editor.fuzhi_shuzu_dangyuange(0, 0), editor.fuzhi_shuzu_dangyuange(0, 1), editor.fuzhi_shuzu_dangyuange(1, 0), editor.fuzhi_shuzu_dangyuange(1, 1)})
+            Assert.Equal("中砂", grid.Rows(1).Cells(1).Value)
         Next
-        editor.btncj.PerformClick()
-        Assert.Equal({2, 2}, {editor.fzhang, editor.SelectedColumnCount})
-        Assert.Equal({"水泥", "t", "中砂", "m3"}, {editor.fuzhi_shuzu_dangyuange(0, 0), editor.fuzhi_shuzu_dangyuange(0, 1), editor.fuzhi_shuzu_dangyuange(1, 0), editor.fuzhi_shuzu_dangyuange(1, 1)})
-        Assert.Equal("中砂", grid.Rows(1).Cells(1).Value)
-        ' The same block dragged from its top-left corner, where the current cell stays.
-        grid.CurrentCell = grid.Rows(0).Cells(1)
-        grid.ClearSelection()
-        For Each address In {New Point(1, 0), New Point(2, 0), New Point(1, 1), New Point(2, 1)}
-            grid.Rows(address.Y).Cells(address.X).Selected = True
-        Next
-        editor.btncj.PerformClick()
-        Assert.Equal({2, 2}, {editor.fzhang, editor.SelectedColumnCount})
-        Assert.Equal({"水泥", "t", "中砂", "m3"}, {editor.fuzhi_shuzu_dangyuange(0, 0), editor.fuzhi_shuzu_dangyuange(0, 1), editor.fuzhi_shuzu_dangyuange(1, 0), editor.fuzhi_shuzu_dangyuange(1, 1)})
         editor.btcopy.PerformClick()
         Assert.Equal("中砂", editor.fuzhi_shuzu_dangyuange(1, 0))
         Assert.Equal({"", "", "1"}, {grid.Rows(1).Cells(1).Value, grid.Rows(0).Cells(2).Value, grid.Rows(0).Cells(0).Value})
