@@ -12,6 +12,7 @@ Partial Public Class Form1
                 ' The block must be copied into the buffer before the loop below blanks the same
                 ' cells. Otherwise the buffer would hold empty strings.
                 Call Kuaijian()
+                If fzhang = 0 Then Exit Sub
                 For Each xg As DataGridViewCell In DataGridViewX2.SelectedCells
                     ' Column 0 is never blanked. It is still copied into the buffer when selected.
                     If xg.ColumnIndex = 0 Then
@@ -22,6 +23,7 @@ Partial Public Class Form1
                 Next
             Case "定额前台显示顺序管理"
                 Call Kuaijian()
+                If fzhang = 0 Then Exit Sub
                 For Each xg As DataGridViewCell In DataGridViewX1.SelectedCells
                     If xg.ColumnIndex = 0 Then
 
@@ -33,6 +35,7 @@ Partial Public Class Form1
                 Exit Sub
             Case "人工目录管理"
                 Call Kuaijian()
+                If fzhang = 0 Then Exit Sub
                 For Each xg As DataGridViewCell In DataGridViewX4.SelectedCells
                     If xg.ColumnIndex = 0 Then
 
@@ -43,6 +46,7 @@ Partial Public Class Form1
 
             Case "主材目录管理"
                 Call Kuaijian()
+                If fzhang = 0 Then Exit Sub
                 For Each xg As DataGridViewCell In DataGridViewX5.SelectedCells
                     If xg.ColumnIndex = 0 Then
 
@@ -52,6 +56,7 @@ Partial Public Class Form1
                 Next
             Case "辅材目录管理"
                 Call Kuaijian()
+                If fzhang = 0 Then Exit Sub
                 For Each xg As DataGridViewCell In DataGridViewX6.SelectedCells
                     If xg.ColumnIndex = 0 Then
 
@@ -61,6 +66,7 @@ Partial Public Class Form1
                 Next
             Case "机械目录管理"
                 Call Kuaijian()
+                If fzhang = 0 Then Exit Sub
                 For Each xg As DataGridViewCell In DataGridViewX7.SelectedCells
                     If xg.ColumnIndex = 0 Then
 
@@ -89,6 +95,7 @@ Partial Public Class Form1
                     ' yl and yh are the block's last selected column and row, its bottom-right
                     ' corner, whichever way the block was dragged.
                     Dim pcmz = DataGridViewX2.SelectedCells.Cast(Of DataGridViewCell)()
+                    If Not pcmz.Any() Then Exit Sub
                     yl = pcmz.Max(Function(c) c.ColumnIndex)
                     yh = pcmz.Max(Function(c) c.RowIndex)
                     Dim a As Integer = 0
@@ -111,8 +118,9 @@ Partial Public Class Form1
                     Next
                     ' Assigning the Double quotient to an Integer rounds it. A rectangular block
                     ' divides exactly: 12 selected cells over 3 columns gives 4 rows. The corner
-                    ' cell must itself be selected, or SelectedColumnCount stays 0 and this
-                    ' divides by zero.
+                    ' cell must itself be selected, or SelectedColumnCount stays 0 and nothing is
+                    ' copied (a cut then blanks nothing).
+                    If SelectedColumnCount = 0 Then Exit Sub
                     fzhang = DataGridViewX2.SelectedCells.Count / SelectedColumnCount
                     ' ReDim bounds are inclusive, so the last buffer row and column are never
                     ' filled and stay Nothing.
@@ -131,6 +139,7 @@ Partial Public Class Form1
                     Dim yh As Integer
                     Dim yl As Integer
                     Dim pcmz = DataGridViewX1.SelectedCells.Cast(Of DataGridViewCell)()
+                    If Not pcmz.Any() Then Exit Sub
                     yl = pcmz.Max(Function(c) c.ColumnIndex)
                     yh = pcmz.Max(Function(c) c.RowIndex)
                     Dim a As Integer = 0
@@ -146,6 +155,7 @@ Partial Public Class Form1
                         End If
                         a = a + 1
                     Next
+                    If SelectedColumnCount = 0 Then Exit Sub
                     fzhang = DataGridViewX1.SelectedCells.Count / SelectedColumnCount
                     ReDim fuzhi_shuzu_dangyuange(fzhang, SelectedColumnCount)
                     For huz = 0 To fzhang - 1
@@ -161,6 +171,7 @@ Partial Public Class Form1
                     Dim yh As Integer
                     Dim yl As Integer
                     Dim pcmz = DataGridViewX4.SelectedCells.Cast(Of DataGridViewCell)()
+                    If Not pcmz.Any() Then Exit Sub
                     yl = pcmz.Max(Function(c) c.ColumnIndex)
                     yh = pcmz.Max(Function(c) c.RowIndex)
                     Dim a As Integer = 0
@@ -176,6 +187,7 @@ Partial Public Class Form1
                         End If
                         a = a + 1
                     Next
+                    If SelectedColumnCount = 0 Then Exit Sub
                     fzhang = DataGridViewX4.SelectedCells.Count / SelectedColumnCount
                     ReDim fuzhi_shuzu_dangyuange(fzhang, SelectedColumnCount)
                     For huz = 0 To fzhang - 1
@@ -188,6 +200,7 @@ Partial Public Class Form1
                     Dim yh As Integer
                     Dim yl As Integer
                     Dim pcmz = DataGridViewX5.SelectedCells.Cast(Of DataGridViewCell)()
+                    If Not pcmz.Any() Then Exit Sub
                     yl = pcmz.Max(Function(c) c.ColumnIndex)
                     yh = pcmz.Max(Function(c) c.RowIndex)
                     Dim a As Integer = 0
@@ -203,6 +216,7 @@ Partial Public Class Form1
                         End If
                         a = a + 1
                     Next
+                    If SelectedColumnCount = 0 Then Exit Sub
                     fzhang = DataGridViewX5.SelectedCells.Count / SelectedColumnCount
                     ReDim fuzhi_shuzu_dangyuange(fzhang, SelectedColumnCount)
                     For huz = 0 To fzhang - 1
@@ -215,6 +229,7 @@ Partial Public Class Form1
                     Dim yh As Integer
                     Dim yl As Integer
                     Dim pcmz = DataGridViewX6.SelectedCells.Cast(Of DataGridViewCell)()
+                    If Not pcmz.Any() Then Exit Sub
                     yl = pcmz.Max(Function(c) c.ColumnIndex)
                     yh = pcmz.Max(Function(c) c.RowIndex)
                     Dim a As Integer = 0
@@ -230,6 +245,7 @@ Partial Public Class Form1
                         End If
                         a = a + 1
                     Next
+                    If SelectedColumnCount = 0 Then Exit Sub
                     fzhang = DataGridViewX6.SelectedCells.Count / SelectedColumnCount
                     ReDim fuzhi_shuzu_dangyuange(fzhang, SelectedColumnCount)
                     For huz = 0 To fzhang - 1
@@ -243,6 +259,7 @@ Partial Public Class Form1
                     Dim yh As Integer
                     Dim yl As Integer
                     Dim pcmz = DataGridViewX7.SelectedCells.Cast(Of DataGridViewCell)()
+                    If Not pcmz.Any() Then Exit Sub
                     yl = pcmz.Max(Function(c) c.ColumnIndex)
                     yh = pcmz.Max(Function(c) c.RowIndex)
                     Dim a As Integer = 0
@@ -258,6 +275,7 @@ Partial Public Class Form1
                         End If
                         a = a + 1
                     Next
+                    If SelectedColumnCount = 0 Then Exit Sub
                     fzhang = DataGridViewX7.SelectedCells.Count / SelectedColumnCount
                     ReDim fuzhi_shuzu_dangyuange(fzhang, SelectedColumnCount)
                     For huz = 0 To fzhang - 1

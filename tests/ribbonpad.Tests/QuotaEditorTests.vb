@@ -105,6 +105,16 @@ Public Class QuotaEditorTests
             Assert.Equal({"水泥", "t", "中砂", "m3"}, {editor.fuzhi_shuzu_dangyuange(0, 0), editor.fuzhi_shuzu_dangyuange(0, 1), editor.fuzhi_shuzu_dangyuange(1, 0), editor.fuzhi_shuzu_dangyuange(1, 1)})
             Assert.Equal("中砂", grid.Rows(1).Cells(1).Value)
         Next
+        ' With nothing selected, or the block without its corner (deselected by ctrl-click),
+        ' nothing is copied or cut.
+        grid.ClearSelection()
+        editor.btncj.PerformClick()
+        For Each address In {New Point(1, 0), New Point(2, 0), New Point(1, 1)}
+            grid.Rows(address.Y).Cells(address.X).Selected = True
+        Next
+        editor.btcopy.PerformClick()
+        Assert.Equal({"水泥", "中砂"}, {grid.Rows(0).Cells(1).Value, grid.Rows(1).Cells(1).Value})
+        grid.Rows(1).Cells(2).Selected = True
         editor.btcopy.PerformClick()
         Assert.Equal("中砂", editor.fuzhi_shuzu_dangyuange(1, 0))
         Assert.Equal({"", "", "1"}, {grid.Rows(1).Cells(1).Value, grid.Rows(0).Cells(2).Value, grid.Rows(0).Cells(0).Value})
