@@ -167,7 +167,7 @@ Partial Public Class Form3
         Dim myReader As OleDbDataReader = myCmd.ExecuteReader()
         Do While myReader.Read()
             ' With several matching rows, the last one's value is the one left in the box.
-            ComboBox1.Text = myReader("专业范围")
+            ComboBox1.Text = myReader("专业范围") & ""
         Loop
         myReader.Close()
         myCmd.Dispose()

@@ -11,8 +11,8 @@ Public Class Form3Tests
     ''' Form3 (its default instance, which the quota editor's double-click opens) on the editor's first
     ''' 定额 row; shown modeless, so that the test can use it.
     ''' </summary>
-    Private Function OpenOnQuotaRow() As Form3
-        PrepareProgramFolder()
+    Private Function OpenOnQuotaRow(Optional ByVal prepare As Boolean = True) As Form3
+        If prepare Then PrepareProgramFolder()
         ribbonpad.My.MyProject.Forms.Form1 = Nothing
         Dim editor As Form1 = ribbonpad.My.MyProject.Forms.Form1
         editor.Show()
@@ -76,6 +76,17 @@ Public Class Form3Tests
         Assert.Equal("4", again.DataGridViewX8.Rows(0).Cells(2).Value)
         Assert.Equal("0.5", again.DataGridViewX6.Rows(0).Cells(2).Value)
         again.Close()
+    End Sub
+
+    ' A 定额 whose 专业范围 is empty (NULL) leaves the box empty and still loads the trees.
+    <Fact>
+    Public Sub Form3_QuotaWithoutRange_StillLoadsItsTrees()
+        PrepareProgramFolder()
+        Query(Path.Combine(Application.StartupPath, "image", "主题库", "专业数据.accdb"), "update Detree set 专业范围=NULL")
+        Dim f = OpenOnQuotaRow(False)
+        Assert.Equal("", f.ComboBox1.Text)
+        Assert.Equal({"普工", "技工"}, f.TreeView1.Nodes(0).Nodes.Cast(Of TreeNode)().Select(Function(n) n.Text))
+        f.Close()
     End Sub
 
     <Fact>
