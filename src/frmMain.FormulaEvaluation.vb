@@ -120,7 +120,7 @@ A:
                     For i = 0 To cfz.Length - 1
                         If IsNumeric(cfz(i)) = False Then
                             If InStr(cfz(i), "√") > 0 And InStr(cfz(i), "/") <= 0 Then
-                                bds = Replace(bds, cfz(i), Val(Replace(cfz(i), "√", "")) * Val(Replace(cfz(i), "√", "")), 1, 1)
+                                bds = Replace(bds, cfz(i), Math.Sqrt(Val(Replace(cfz(i), "√", ""))), 1, 1)
                                 Continue Do
                             ElseIf InStr(cfz(i), "/") > 0 Then
                                 bds = Replace(bds, cfz(i), Val(Replace(cfz(i), "√", "")) * Val(Replace(cfz(i), "/", "")) * Val(Replace(cfz(i), "~", "")), 1, 1)

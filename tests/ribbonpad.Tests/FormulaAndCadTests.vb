@@ -15,13 +15,14 @@ Public Class FormulaAndCadTests
     End Function
 
     ' The 计算式 cell gives the quantity and the total; a name that the project defines stands for
-    ' its value; a formula that cannot be read gives 0, as the code says.
+    ' its value; √ takes the square root; a formula that cannot be read gives 0, as the code says.
     <Theory>
     <InlineData("长*8*1.8", "180", "4500")>
     <InlineData("-(长+2.5)/3", "-5", "-125")>
     <InlineData("2*-3^2", "-18", "-450")>
     <InlineData("长*(8", "0", "0")>
     <InlineData("长/5", "2.5", "63")>
+    <InlineData("√16*2", "8", "200")>
     Public Sub ProjectGridFormulaGivesQuantity(ByVal formula As String, ByVal quantity As String, ByVal total As String)
         Dim main As frmMain = OpenMainWindow()
         Dim row As DataGridViewRow = OpenRow(main, "", "25", "")
