@@ -15,7 +15,7 @@ Partial Public Class frmMain
 
 #Region "压密隔离墙面板详情"
     Private Sub CheckAndLoadReports(sender As System.Object, e As System.EventArgs) Handles ButtonItem9.Click
-        TaskDialog.Show("清空后将不可恢复，是否确定要清空工程详情信息？", CType(7, eTaskDialogIcon), "提示", "", CType(2, eTaskDialogButton), CType(4, eTaskDialogBackgroundColor))
+        If TaskDialog.Show("清空后将不可恢复，是否确定要清空工程详情信息？", CType(7, eTaskDialogIcon), "提示", "", CType(6, eTaskDialogButton), CType(4, eTaskDialogBackgroundColor)) <> eTaskDialogResult.Yes Then Exit Sub
         ribbonControl1.SelectedRibbonTabItem = RibbonTabItem4
         ' Clearing the current cell ends any edit in progress before the data is reloaded.
         DataGridViewX2.CurrentCell = Nothing
@@ -143,9 +143,9 @@ Partial Public Class frmMain
         Else
             Try
                 Me.DataGridViewX2.Rows.RemoveAt(Me.DataGridViewX2.CurrentCell.RowIndex)
-                ' When the removed row was first, the index is -1; the exception is swallowed and
-                ' ExportCheckedRows does not run.
-                Me.DataGridViewX2.CurrentCell = Me.DataGridViewX2.Rows(Me.DataGridViewX2.CurrentCell.RowIndex - 1).Cells(Me.DataGridViewX2.CurrentCell.ColumnIndex)
+                ' The current cell moves to the row above the removed one, or stays on the new
+                ' first row when the removed row was first.
+                Me.DataGridViewX2.CurrentCell = Me.DataGridViewX2.Rows(Math.Max(Me.DataGridViewX2.CurrentCell.RowIndex - 1, 0)).Cells(Me.DataGridViewX2.CurrentCell.ColumnIndex)
                 ExportCheckedRows()
             Catch ex As Exception
 

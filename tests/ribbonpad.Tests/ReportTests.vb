@@ -82,11 +82,18 @@ Public Class ReportTests
         main.Close()
     End Sub
 
-    ' 工程详情: after its question, the project's details report on the loaded data.
+    ' 工程详情: after its question, answered Yes, the project's details report on the loaded data;
+    ' answered No, nothing changes.
     <Fact>
     Public Sub ProjectDetailsShowCostRows()
         Dim main As frmMain = OpenMainWindow()
-        AnswerNextDialog(DialogResult.OK)
+        Dim ribbon As RibbonControl = Member(Of RibbonControl)(main, "ribbonControl1")
+        Dim tab As RibbonTabItem = ribbon.SelectedRibbonTabItem
+        AnswerNextDialog(DialogResult.No)
+        main.ButtonItem9.PerformClick()
+        Assert.Same(tab, ribbon.SelectedRibbonTabItem)
+        Assert.NotEqual("ribbonpad.surface_Report.rdlc", main.ReportViewer58.LocalReport.ReportEmbeddedResource)
+        AnswerNextDialog(DialogResult.Yes)
         main.ButtonItem9.PerformClick()
         Assert.Equal("ribbonpad.surface_Report.rdlc", main.ReportViewer58.LocalReport.ReportEmbeddedResource)
         ' The project (gcxx) is DataSet1 and the costs (gsxx) DataSet2, as for a new project.
@@ -96,8 +103,8 @@ Public Class ReportTests
         main.LabelItem7.Text = "新工程"
         main.LabelItem6.Text = IO.Path.Combine(IO.Path.GetTempPath(), "新工程.mdb")
         Dim messages As List(Of String) = DialogsShownBy(Sub() main.ButtonItem9.PerformClick())
-        ' The question, then the error's message box (each answered with its OK button).
-        Assert.Equal(2, messages.Where(Function(text) text = "OK").Count())
+        ' The question, then the error's message box.
+        Assert.Equal({"Yes", "OK"}, messages.Where(Function(text) text = "Yes" OrElse text = "OK"))
         main.Close()
     End Sub
 
