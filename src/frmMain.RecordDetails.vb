@@ -227,7 +227,7 @@ Partial Public Class frmMain
                     textmat = Mid(textmat, existsname + 6)
                     mirror = Val(textmat)
                 Catch ex As Exception
-
+                    GoTo HideRows
                 End Try
                 Dim purposes As String = ""
                 Dim temproot As String = ""
@@ -279,7 +279,7 @@ Partial Public Class frmMain
                 commremarks.Parameters.AddWithValue("@編號", purposes)
                 Dim readerremarks As OleDbDataReader = commremarks.ExecuteReader
                 Do While readerremarks.Read = True
-                    remarks = readerremarks(0)
+                    remarks = readerremarks(0) & ""
 
                 Loop
                 readerremarks.Close()

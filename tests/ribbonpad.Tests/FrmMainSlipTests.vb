@@ -74,7 +74,7 @@ Public Class FrmMainSlipTests
     End Sub
 
     ' frmMain.RecordDetails.vb:237: a row stored at a B location (column 16 "[B01-[備註/…") reads its
-    ' remark from PictureBase.accdb in the program's MMS folder (the path lacked both "\").
+    ' remark from PictureBase.accdb in the program's MMS folder (the path lacked both "\"); 删除 on it.
     <Fact>
     Public Sub ClickingLocationOfBStoreShowsItsRemark()
         Dim main As frmMain = OpenMainWindow()
@@ -82,17 +82,34 @@ Public Class FrmMainSlipTests
         Directory.CreateDirectory(Path.GetDirectoryName(store))
         File.WriteAllBytes(store, New Byte() {})
         Query(store, "create table [Table] (名稱 text, 編號 text, 備註 text)")
-        Query(store, "insert into [Table] values ('01', '01', '防潮')")
+        Query(store, "insert into [Table] values ('01', '01', '防潮'), ('02', '02', NULL)")
         Query(store, "create table Img (圖 blob, 編號 text)")
         Query(store, "create table FileObject (位置 text, 狀態 text, 格位 text)")
-        Dim cells(16) As Object
-        cells(0) = "1" : cells(1) = "支架" : cells(2) = "STD-001" : cells(4) = "件" : cells(16) = "[B01-[備註/xxxxx3"
-        OpenRows(main, WorkingDatabase, cells)
-        main.DataGridViewX2.CurrentCell = main.DataGridViewX2.Rows(0).Cells(2)
-        DialogsShownBy(Sub() Raise(main.DataGridViewX2, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(2, 0, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))))
+        Dim rows As New List(Of Object())
+        For Each location As String In {"[B01-[備註/xxxxx3", "[B02-[備註/xxxxx3", "[B01-[備註"}
+            Dim cells(16) As Object
+            cells(0) = rows.Count + 1 : cells(1) = "支架" : cells(2) = "STD-001" : cells(4) = "件" : cells(16) = location
+            rows.Add(cells)
+        Next
+        OpenRows(main, WorkingDatabase, rows.ToArray())
+        Dim click = Sub(row As Integer)
+                        main.DataGridViewX2.CurrentCell = main.DataGridViewX2.Rows(row).Cells(2)
+                        DialogsShownBy(Sub() Raise(main.DataGridViewX2, "OnCellMouseClick", New DataGridViewCellMouseEventArgs(2, row, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))))
+                    End Sub
+        ' A remark left empty (NULL) shows as empty; a location without its "/" shows only the store.
+        click(1)
+        Assert.Equal({"備註", ""}, {main.DataGridViewX4.Rows(0).Cells(1).Value, main.DataGridViewX4.Rows(0).Cells(2).Value})
+        click(2)
+        Assert.Equal("B01", main.Label7.Text)
+        Assert.True(main.DataGridViewX4.Rows(0).IsNewRow)
+        click(0)
         Assert.Equal("B01", main.Label7.Text)
         Assert.Equal({"備註", "防潮"}, {main.DataGridViewX4.Rows(0).Cells(1).Value, main.DataGridViewX4.Rows(0).Cells(2).Value})
         Assert.Equal(3D, main.NumericUpDown6.Value)
+        ' 删除 (frmMain.RibbonAndEmbedding.vb RemoveCurrentRow) on the first row goes on to add the
+        ' ticked remark's line.
+        main.ButtonItem38.PerformClick()
+        Assert.Contains("B01：備註=3 防潮", Column(main.DataGridViewX2, 16))
         main.Close()
     End Sub
 
